@@ -1,0 +1,53 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tabChar_cmbJumpForward As System.Windows.Forms.ComboBox
+    Friend WithEvents tabChar_cmbJumpUp As System.Windows.Forms.ComboBox
+    Friend WithEvents tabChar_cmbCrouchDown As System.Windows.Forms.ComboBox
+    Friend WithEvents tabChar_cmbWalking As System.Windows.Forms.ComboBox
+    Friend WithEvents tabChar_cmbStanding As System.Windows.Forms.ComboBox
+    Friend WithEvents tabFrame_lblCancelable As System.Windows.Forms.Label
+    Friend WithEvents tabFrame_lblMoveY As System.Windows.Forms.Label
+    Friend WithEvents tabFrame_lblMoveX As System.Windows.Forms.Label
+    Friend WithEvents tabAction_picX_Offset As System.Windows.Forms.PictureBox
+    Friend WithEvents tabFrame_numMoveX As System.Windows.Forms.NumericUpDown
+    Friend WithEvents tabFrame_numMoveY As System.Windows.Forms.NumericUpDown
+    Friend WithEvents tabFrame_numDuration As System.Windows.Forms.NumericUpDown
+    Friend WithEvents tabFrame_cmbCancelable As System.Windows.Forms.ComboBox
+    Friend WithEvents tabFrame_grpFrames As System.Windows.Forms.GroupBox
+    Friend WithEvents tabFrame_numCycleFrame As System.Windows.Forms.NumericUpDown
+    Friend WithEvents tabFrame_btnRemoveLastFrame As System.Windows.Forms.Button
+    Friend WithEvents tabFrame_btnAddFrame As System.Windows.Forms.Button
+    Friend WithEvents tabAction_grpSelectAction As System.Windows.Forms.GroupBox
+    Friend WithEvents tabAction_btnRemoveAction As System.Windows.Forms.Button
+    Friend WithEvents tabAction_btnAddNewAction As System.Windows.Forms.Button
+    Friend WithEvents tabAction_listActions As System.Windows.Forms.ListBox
+    Friend WithEvents tabFrame_grpProjectiles As System.Windows.Forms.GroupBox
+    Friend WithEvents tabFrame_picProjectile As System.Windows.Forms.PictureBox
+    Friend WithEvents tabFrame_numCycleProjectiles As System.Windows.Forms.NumericUpDown
+    Friend WithEvents tabFrame_btnAddProjectile As System.Windows.Forms.Button
+    Friend WithEvents tabFrame_btnRemoveProjectile As System.Windows.Forms.Button
+    Friend WithEvents tabFrame_lblProjectileFilepath As System.Windows.Forms.Label
+    Friend WithEvents tabFrame_txtProjectileFilepath As System.Windows.Forms.TextBox
+    Friend WithEvents tabBoxes_toolBoxEdit As System.Windows.Forms.ToolStrip
+    Friend WithEvents tabBoxes_btnNewHurt As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tabBoxes_btnNewHit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tabChar_lblMugshot As System.Windows.Forms.Label
+    Friend WithEvents tabChar_txtMugshot As System.Windows.Forms.TextBox
+    Friend WithEvents tabBoxes_sepAddBox As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tabBoxes_btnMoveBox As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tabBoxes_btnResizeBox As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tabBoxes_sepControlTip As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tabBoxes_lblControlTip As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tabBoxes_btnDeleteBox As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tabBoxes_sepDeleteBox As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tabBoxes_pnlBoxProperties As System.Windows.Forms.Panel
+    Friend WithEvents tabBoxes_numHeight As System.Windows.Forms.NumericUpDown
+    Friend WithEvents tabBoxes_numWidth As System.Windows.Forms.NumericUpDown
+    Friend WithEvents tabBoxes_numY As System.Windows.Forms.NumericUpDown
+    Friend WithEvents tabBoxes_numX As System.Windows.Forms.NumericUpDown
+    Friend WithEvents tabBoxes_lblHeight As System.Windows.Forms.Label
+    Friend WithEvents tabBoxes_lblWidth As System.Windows.Forms.Label
+    Friend WithEvents tabBoxes_lblY As System.Windows.Forms.Label
+    Friend WithEvents tabBoxes_lblX As System.Windows.Forms.Label
+End Class

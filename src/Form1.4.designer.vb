@@ -1,0 +1,54 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pnlHitControls As System.Windows.Forms.Panel
+    Friend WithEvents tabBoxes_chkLowBlock As System.Windows.Forms.CheckBox
+    Friend WithEvents tabBoxes_chkHighBlock As System.Windows.Forms.CheckBox
+    Friend WithEvents tabBoxes_cmbEffect As System.Windows.Forms.ComboBox
+    Friend WithEvents tabBoxes_lblEffect As System.Windows.Forms.Label
+    Friend WithEvents tabBoxes_lblBlockstun As System.Windows.Forms.Label
+    Friend WithEvents tabBoxes_lblHitstun As System.Windows.Forms.Label
+    Friend WithEvents tabBoxes_lblDamage As System.Windows.Forms.Label
+    Friend WithEvents tabFrame_lblSfxFilepath As System.Windows.Forms.Label
+    Friend WithEvents tabFrame_txtSfxFilepath As System.Windows.Forms.TextBox
+    Friend WithEvents tabFrame_lblMaxFrame As System.Windows.Forms.Label
+    Friend WithEvents tabBoxes_radHitbox As ArrowlessRadioButton
+    Friend WithEvents tabBoxes_radHurtbox As ArrowlessRadioButton
+    Friend WithEvents tabBoxes_numBlockstun As ArrowlessNumericUpDown
+    Friend WithEvents tabBoxes_numHitstun As ArrowlessNumericUpDown
+    Friend WithEvents tabBoxes_numDamage As ArrowlessNumericUpDown
+    Friend WithEvents tabBoxes_btnClearBoxes As ArrowlessButton
+    Friend WithEvents tabBoxes_btnPasteBoxes As ArrowlessButton
+    Friend WithEvents tabBoxes_btnCopyBoxes As ArrowlessButton
+    Friend WithEvents tabBoxes_lblMaxBox As System.Windows.Forms.Label
+    Friend WithEvents tabFrame_pnlProjectDimensions As System.Windows.Forms.Panel
+    Friend WithEvents tabFrame_lblMaxProjectile As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents tabFrame_numProjectSpeedY As System.Windows.Forms.NumericUpDown
+    Friend WithEvents tabFrame_numProjectSpeedX As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents tabFrame_numProjectY As System.Windows.Forms.NumericUpDown
+    Friend WithEvents tabFrame_numProjectX As System.Windows.Forms.NumericUpDown
+    Friend WithEvents tabFrame_lblY_Offset As System.Windows.Forms.Label
+    Friend WithEvents tabFrame_lblX_Offset As System.Windows.Forms.Label
+    Friend WithEvents tabAction_btnPreviewAnimation As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents tabBoxes_numKnockback As ArrowlessNumericUpDown
+    Friend WithEvents tabAction_lblArrowKeyTip As System.Windows.Forms.Label
+    Friend WithEvents tabChar_cmbCrouchingIdle As System.Windows.Forms.ComboBox
+    Friend WithEvents tabChar_lblCrouchingIdle As System.Windows.Forms.Label
+    Friend WithEvents tabChar_cmbBlockLow As System.Windows.Forms.ComboBox
+    Friend WithEvents tabChar_cmbBlockHigh As System.Windows.Forms.ComboBox
+    Friend WithEvents tabChar_cmbBlockStanding As System.Windows.Forms.ComboBox
+    Friend WithEvents tabChar_lblBlockHigh As System.Windows.Forms.Label
+    Friend WithEvents tabChar_lblBlockStanding As System.Windows.Forms.Label
+    Friend WithEvents tabChar_lblBlockLow As System.Windows.Forms.Label
+    Friend WithEvents tabBoxes_numDizzyStun As ArrowlessNumericUpDown
+    Friend WithEvents tabBoxes_lblDizzyStun As System.Windows.Forms.Label
+    Friend WithEvents tabChar_lblDizzy As System.Windows.Forms.Label
+    Friend WithEvents tabChar_cmbDizzy As System.Windows.Forms.ComboBox
+    Friend WithEvents tabChar_cmbJumpingRecoil As System.Windows.Forms.ComboBox
+    Friend WithEvents tabChar_lblJumpingRecoil As System.Windows.Forms.Label
+    Friend WithEvents tabChar_cmbIntro As System.Windows.Forms.ComboBox
+    Friend WithEvents tabChar_lblIntro As System.Windows.Forms.Label
+End Class
