@@ -18,7 +18,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub confirmCloseProgram(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Moving focus makes an edited text box raise LostFocus and commit its value before
+        ' Moving focus makes an edited text box raise Leave and commit its value before
         ' unsavedData is checked.
         menuStrip.Focus()
         Dim result As DialogResult
@@ -34,7 +34,7 @@ Partial Public Class Form1
     End Sub
 
     'Each time a new tab is selected, updates what information is displayed
-    Private Sub switchTab(sender As TabControl, e As EventArgs)
+    Private Sub switchTab(sender As TabControl, e As EventArgs) Handles tabControl.SelectedIndexChanged
         updateCurrentTab()
     End Sub
 
@@ -146,8 +146,8 @@ Partial Public Class Form1
         Application.Exit()
     End Sub
 
-    Private Sub focusOnMenuStrip(sender As ToolStripMenuItem, e As EventArgs) Handles menuFileOption.Click, menuEdit.Click, menuAction.Click, menuHelp.Click
-        ' Taking focus commits any pending text box edit through its LostFocus handler.
+    Private Sub focusOnMenuStrip(sender As ToolStripMenuItem, e As EventArgs) Handles menuFile.Click, menuEdit.Click, menuAction.Click, menuHelp.Click
+        ' Taking focus commits any pending text box edit through its Leave handler.
         menuStrip.Focus()
     End Sub
 
@@ -184,7 +184,7 @@ Partial Public Class Form1
 
     'Changes the name of the current character
     'Errors if you attempt to change character name to nothing
-    Private Sub changeCharacterName(sender As TextBox, e As EventArgs) Handles tabChar_txtName.LostFocus
+    Private Sub changeCharacterName(sender As TextBox, e As EventArgs) Handles tabChar_txtName.Leave
         ' In VB a string compared with Nothing is compared with "", so an empty name reverts to
         ' the stored one.
         If sender.Text <> Nothing Then
@@ -202,7 +202,7 @@ Partial Public Class Form1
 
     'Changes the mugshot of the current character
     'Errors if you try to give the character an invalid file
-    Private Sub changeMugshot(sender As TextBox, e As EventArgs) Handles tabChar_txtMugshot.LostFocus
+    Private Sub changeMugshot(sender As TextBox, e As EventArgs) Handles tabChar_txtMugshot.Leave
         If sender.Text <> activeCharacter.mugFile Then
             If checkMugshot(sender.Text, False) Then
 
@@ -256,8 +256,14 @@ Partial Public Class Form1
 
     'Switches between three different default action modes
     Private Sub changeDefaultAction(sender As ComboBox, e As EventArgs) Handles _
-    tabChar_cmbIdle.DropDownClosed, _
-    tabChar_cmbTripped.DropDownClosed
+    tabChar_cmbTripped.DropDownClosed, tabChar_cmbBlockHigh.DropDownClosed, tabChar_cmbBlockLow.DropDownClosed, _
+    tabChar_cmbBlockStanding.DropDownClosed, tabChar_cmbChipKO.DropDownClosed, tabChar_cmbCrouchDown.DropDownClosed, _
+    tabChar_cmbCrouchingIdle.DropDownClosed, tabChar_cmbCrouchingRecoil.DropDownClosed, tabChar_cmbDizzy.DropDownClosed, _
+    tabChar_cmbFalling.DropDownClosed, tabChar_cmbIntro.DropDownClosed, tabChar_cmbJumpBack.DropDownClosed, _
+    tabChar_cmbJumpForward.DropDownClosed, tabChar_cmbJumpUp.DropDownClosed, tabChar_cmbJumpingRecoil.DropDownClosed, _
+    tabChar_cmbKnockdown.DropDownClosed, tabChar_cmbLaunched.DropDownClosed, tabChar_cmbRecover.DropDownClosed, _
+    tabChar_cmbStanding.DropDownClosed, tabChar_cmbStandingRecoil.DropDownClosed, tabChar_cmbVictory.DropDownClosed, _
+    tabChar_cmbWalking.DropDownClosed
         'Updates participating default action
         For Each i In tabChar_grpDefaultActions.Controls
             If TypeOf (i) Is ComboBox Then
@@ -283,7 +289,7 @@ Partial Public Class Form1
     '
 
     'Changes the name of the selected action
-    Private Sub changeActionName(sender As TextBox, e As EventArgs) Handles tabAction_txtName.LostFocus
+    Private Sub changeActionName(sender As TextBox, e As EventArgs) Handles tabAction_txtName.Leave
         If sender.Text = "" Then
             sender.Text = activeCharacter.actionList(activeAction).name
 
@@ -294,7 +300,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub selectActionFromList(sender As ListBox, e As EventArgs) Handles tabAction_lstActions.SelectedIndexChanged
+    Private Sub selectActionFromList(sender As ListBox, e As EventArgs) Handles tabAction_listActions.Click
         ' The frame and box selection are reset before loadNewSprite and updateActionFields read
         ' them.
         activeFrame = 0
@@ -304,7 +310,7 @@ Partial Public Class Form1
         updateActionFields()
     End Sub
 
-    Private Sub addNewAction(sender As Button, e As EventArgs) Handles tabAction_btnNew.Click
+    Private Sub addNewAction(sender As Button, e As EventArgs) Handles tabAction_btnAddNewAction.Click
         Dim newAction As Action = New Action
         Dim newFrame As Frame = New Frame
         Dim dialog As AddNewAction = New AddNewAction
@@ -342,7 +348,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub removeAction(sender As Button, e As EventArgs) Handles tabAction_btnRemove.Click
+    Private Sub removeAction(sender As Button, e As EventArgs) Handles tabAction_btnRemoveAction.Click
         Dim result As DialogResult = MessageBox.Show("Delete the selected action?", "Delete Action", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
         If result = DialogResult.Yes Then
@@ -396,7 +402,7 @@ Partial Public Class Form1
         Next
     End Sub
 
-    Private Sub inputActionSpritesheet(sender As TextBox, e As EventArgs) Handles tabAction_txtFilepath.LostFocus
+    Private Sub inputActionSpritesheet(sender As TextBox, e As EventArgs) Handles tabAction_txtFilepath.Leave
         If sender.Text = "" Then
             sender.Text = activeCharacter.actionList(activeAction).filepath
 
@@ -418,7 +424,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub inputActionCondition(sender As ComboBox, e As EventArgs) Handles tabAction_cmbCondition.DropDownClosed
+    Private Sub inputActionCondition(sender As ComboBox, e As EventArgs) Handles tabAction_cmbCondition.DropDownClosed, tabAction_cmbCondition.Leave
         If loadedFile _
         And sender.SelectedIndex <> activeCharacter.actionList(activeAction).condition Then
 
@@ -437,7 +443,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub inputActionDimensions(sender As NumericUpDown, e As EventArgs) Handles tabAction_numWidth.ValueChanged, tabAction_numHeight.ValueChanged
+    Private Sub inputActionDimensions(sender As NumericUpDown, e As EventArgs) Handles tabAction_numWidth.Leave, tabAction_numHeight.Leave
         If loadedFile Then
 
             ' A cleared numeric box has empty text; the stored value is restored before comparing.
@@ -484,7 +490,7 @@ Partial Public Class Form1
     'RIGHT FIELDS
     '
 
-    Private Sub buttonEditInputs(sender As Button, e As EventArgs) Handles tabAction_btnChangeInputs.Click
+    Private Sub buttonEditInputs(sender As Button, e As EventArgs) Handles tabAction_btnEditInputs.Click
         editInputs()
     End Sub
 
@@ -493,6 +499,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub repaintActionCanvas(sender As PictureBox, e As PaintEventArgs) Handles tabAction_picX_Offset.Paint
+        If Not loadedFile Then Exit Sub
         ' Drawing into an offscreen bitmap and copying it once avoids visible partial redraws.
         Dim bitmap As Bitmap = New Bitmap(CANVAS_WIDTH, CANVAS_HEIGHT)
         Dim buffer As Graphics = Graphics.FromImage(bitmap)
@@ -510,7 +517,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "Frame Data Tab"
-    Private Sub cycleFrame(sender As NumericUpDown, e As EventArgs) Handles tabFrame_numCurrentFrame.ValueChanged
+    Private Sub cycleFrame(sender As NumericUpDown, e As EventArgs) Handles tabFrame_numCycleFrame.ValueChanged
         ' Minimum and Maximum sit one step outside the frame numbers so the control wraps. With
         ' Maximum 4, frames show as 1–3: stepping up to 4 jumps to 1, and stepping down to Minimum
         ' jumps to 3.

@@ -79,7 +79,7 @@ Partial Public Class Form1
     End Sub
 
     'When a number is input into the duration number box, save the duration value of the active frame
-    Private Sub inputFrameDuration(sender As NumericUpDown, e As EventArgs)
+    Private Sub inputFrameDuration(sender As NumericUpDown, e As EventArgs) Handles tabFrame_numDuration.ValueChanged
         ' Value changes that arrive before a character is loaded are ignored, because the indices
         ' below assume a loaded character.
         If (loadedFile = True) Then
@@ -93,7 +93,7 @@ Partial Public Class Form1
     End Sub
 
     'When the cancelable properties (or absence thereof) are clicked in the dropdown, change the cancelable property of the active frame
-    Private Sub inputFrameCancelable(sender As ComboBox, e As EventArgs)
+    Private Sub inputFrameCancelable(sender As ComboBox, e As EventArgs) Handles tabFrame_cmbCancelable.SelectedIndexChanged
         If (loadedFile = True) Then
             Dim thisFrame = activeCharacter.actionList(activeAction).frames(activeFrame)
             ' The cancelable value is the dropdown index, so the order of the dropdown items
@@ -106,7 +106,7 @@ Partial Public Class Form1
     End Sub
 
     'When a number is input into the move x number box, save the horizontal movement of the active frame
-    Private Sub inputFrameMoveX(sender As NumericUpDown, e As EventArgs)
+    Private Sub inputFrameMoveX(sender As NumericUpDown, e As EventArgs) Handles tabFrame_numMoveX.ValueChanged
         If (loadedFile = True) Then
             Dim thisFrame = activeCharacter.actionList(activeAction).frames(activeFrame)
             If (sender.Value <> thisFrame.move_x) Then
@@ -117,7 +117,7 @@ Partial Public Class Form1
     End Sub
 
     'When a number is input into the move Y number box, save the vertical movement of the active frame
-    Private Sub inputFrameMoveY(sender As NumericUpDown, e As EventArgs)
+    Private Sub inputFrameMoveY(sender As NumericUpDown, e As EventArgs) Handles tabFrame_numMoveY.ValueChanged
         If (loadedFile = True) Then
             Dim thisFrame = activeCharacter.actionList(activeAction).frames(activeFrame)
             If (sender.Value <> thisFrame.move_y) Then
@@ -128,7 +128,7 @@ Partial Public Class Form1
     End Sub
 
     'When a filepath is entered and the focus left the box, save the new sfx filepath to the active character (if the fp is valid)
-    Private Sub changeSfxFilepath(sender As TextBox, e As EventArgs)
+    Private Sub changeSfxFilepath(sender As TextBox, e As EventArgs) Handles tabFrame_txtSfxFilepath.Leave
         'If the sfx textbox is empty, clear the sfx filepath
         If (sender.Text = "") Then
             ' An empty box only counts as an edit when a path was stored before.
@@ -163,7 +163,7 @@ Partial Public Class Form1
     End Sub
 
     'When a number is input into the x-offset number box, update the active projectile's x position (if the projectile exists)
-    Private Sub inputProjectileX_Offset(sender As NumericUpDown, e As EventArgs)
+    Private Sub inputProjectileX_Offset(sender As NumericUpDown, e As EventArgs) Handles tabFrame_numProjectX.ValueChanged
         If (loadedFile = True) Then
             'Check whether or not a projectile exists in the current frame (Do nothing if there are no available projectiles)
             If (activeCharacter.actionList(activeAction).frames(activeFrame).projectiles.Count < 1) Then
@@ -180,7 +180,7 @@ Partial Public Class Form1
     End Sub
 
     'When a number is input into the y-offset number box, update the active projectile's y position (if the projectile exists)
-    Private Sub inputProjectileY_Offset(sender As NumericUpDown, e As EventArgs)
+    Private Sub inputProjectileY_Offset(sender As NumericUpDown, e As EventArgs) Handles tabFrame_numProjectY.ValueChanged
         If (loadedFile = True) Then
             'Check whether or not a projectile exists in the current frame (Do nothing if there are no available projectiles)
             If (activeCharacter.actionList(activeAction).frames(activeFrame).projectiles.Count < 1) Then
@@ -197,7 +197,7 @@ Partial Public Class Form1
     End Sub
 
     'When a number is input into the x-speed number box, update the active projectile's x-speed (if the projectile exists)
-    Private Sub inputProjectileX_Speed(sender As NumericUpDown, e As EventArgs)
+    Private Sub inputProjectileX_Speed(sender As NumericUpDown, e As EventArgs) Handles tabFrame_numProjectSpeedX.ValueChanged
         If (loadedFile = True) Then
             'Check whether or not a projectile exists in the current frame (Do nothing if there are no available projectiles)
             If (activeCharacter.actionList(activeAction).frames(activeFrame).projectiles.Count < 1) Then
@@ -213,7 +213,7 @@ Partial Public Class Form1
     End Sub
 
     'When a number is input into the y-speed number box, update the active projectile's y-speed (if the projectile exists)
-    Private Sub inputProjectileY_Speed(sender As NumericUpDown, e As EventArgs)
+    Private Sub inputProjectileY_Speed(sender As NumericUpDown, e As EventArgs) Handles tabFrame_numProjectSpeedY.ValueChanged
         If (loadedFile = True) Then
             'Check whether or not a projectile exists in the current frame (Do nothing if there are no available projectiles)
             If (activeCharacter.actionList(activeAction).frames(activeFrame).projectiles.Count < 1) Then
@@ -318,7 +318,8 @@ Partial Public Class Form1
 
     'Subroutine checks for active character and active animation frame, then writes in the associated image to the canvas //
     'Also writes in the image for the active projectile to the canvas (if projectile or filepath exists)
-    Private Sub repaintFrameCanvas(sender As PictureBox, e As PaintEventArgs)
+    Private Sub repaintFrameCanvas(sender As PictureBox, e As PaintEventArgs) Handles tabFrame_picProjectile.Paint
+        If Not loadedFile Then Exit Sub
         ' Sprite and overlays are composed on an off-screen bitmap, which is then drawn to the
         ' control in one call.
         Dim canvas As New Bitmap(CANVAS_WIDTH, CANVAS_HEIGHT)
@@ -342,7 +343,7 @@ Partial Public Class Form1
     ''' </summary>
 
     'When the 'cycle hitboxes' value is increased (or decreased), the active hitbox value is adjusted to alter which hitbox is displayed
-    Private Sub cycleBoxes(sender As NumericUpDown, e As EventArgs)
+    Private Sub cycleBoxes(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numCycleBoxes.ValueChanged
         ' Maximum and Minimum act as wrap points one step past the real range. Values 1 to Maximum
         ' - 1 are box numbers, so with 3 boxes (Maximum 4, Minimum 0) stepping up to 4 shows box 1
         ' and stepping down to 0 shows box 3. Only a focused control reacts, so values set from
@@ -379,7 +380,7 @@ Partial Public Class Form1
     End Sub
 
     'When a number is input into the x-offset number box, save the x-offset value to the active box if the box exists
-    Private Sub inputBoxX_Offset(sender As NumericUpDown, e As EventArgs)
+    Private Sub inputBoxX_Offset(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numX.ValueChanged
         If (loadedFile = True) Then
             'If the active type is hurtboxes and at least one hurtbox exists in the active frame, then test for changes to all the changed collision box properties
             If (activeBoxType = 0 And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0) Then
@@ -402,7 +403,7 @@ Partial Public Class Form1
     End Sub
 
     'When a number is input into the y-offset number box, save the y-offset value to the active box if the box exists
-    Private Sub inputBoxY_Offset(sender As NumericUpDown, e As EventArgs)
+    Private Sub inputBoxY_Offset(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numY.ValueChanged
         If (loadedFile = True) Then
             'If the active type is hurtboxes and at least one hurtbox exists in the active frame, then test for changes to all the changed collision box properties
             If (activeBoxType = 0 And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0) Then
@@ -425,7 +426,7 @@ Partial Public Class Form1
     End Sub
 
     'When a number is input into the width number box, save the width value to the active box if the box exists
-    Private Sub inputBoxWidth(sender As NumericUpDown, e As EventArgs)
+    Private Sub inputBoxWidth(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numWidth.ValueChanged
         If (loadedFile = True) Then
             'If the active type is hurtboxes and at least one hurtbox exists in the active frame, then test for changes to all the changed collision box properties
             If (activeBoxType = 0 And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0) Then
@@ -448,7 +449,7 @@ Partial Public Class Form1
     End Sub
 
     'When a number is input into the height number box, save the height value to the active box if the box exists
-    Private Sub inputBoxHeight(sender As NumericUpDown, e As EventArgs)
+    Private Sub inputBoxHeight(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numHeight.ValueChanged
         If (loadedFile = True) Then
             'If the active type is hurtboxes and at least one hurtbox exists in the active frame, then test for changes to all the changed collision box properties
             If (activeBoxType = 0 And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0) Then
@@ -536,7 +537,7 @@ Partial Public Class Form1
     End Sub
 
     'When a checkbox is clicked, save the state of that checkbox to highBlock
-    Private Sub checkHighBlock(sender As CheckBox, e As EventArgs)
+    Private Sub checkHighBlock(sender As CheckBox, e As EventArgs) Handles tabBoxes_chkHighBlock.Click
         If (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
             ' Convert.ToInt32 stores the checkbox state as 1 or 0, and each click saves an edit.
             activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID).highBlock = Convert.ToInt32(sender.Checked)
@@ -545,7 +546,7 @@ Partial Public Class Form1
     End Sub
 
     'When a checkbox is clicked, save the state of that checkbox to lowBlock
-    Private Sub checkLowBlock(sender As CheckBox, e As EventArgs)
+    Private Sub checkLowBlock(sender As CheckBox, e As EventArgs) Handles tabBoxes_chkLowBlock.Click
         If (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
             activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID).lowBlock = Convert.ToInt32(sender.Checked)
             saveEditData()
@@ -554,7 +555,7 @@ Partial Public Class Form1
 
     'When a different item is selected from the dropdown, save the array position to the hitbox's 'Effect' value. //
     'The effect list itself may be changed later
-    Private Sub selectHitEffect(sender As ComboBox, e As EventArgs)
+    Private Sub selectHitEffect(sender As ComboBox, e As EventArgs) Handles tabBoxes_cmbEffect.DropDownClosed
         If (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
             ' The stored effect is the list position, so reordering the effect list changes the
             ' meaning of saved files.
@@ -566,25 +567,25 @@ Partial Public Class Form1
 
     'When the Move Box button is clicked, switch the active editor mode over to 0 //
     'This redirects clicking on the sprite canvas to the moving of a box
-    Private Sub tabBoxes_btnMoveBox_Click(sender As ToolStripButton, e As EventArgs)
+    Private Sub tabBoxes_btnMoveBox_Click(sender As ToolStripButton, e As EventArgs) Handles tabBoxes_btnMoveBox.Click
         enableMoveMode()
     End Sub
 
     'When the Resize Box button is clicked, switch the active editor mode over to 1 //
     'This redirects clicking on the sprite canvas to the re-sizing of a box
-    Private Sub tabBoxes_btnResizeBox_Click(sender As ToolStripButton, e As EventArgs)
+    Private Sub tabBoxes_btnResizeBox_Click(sender As ToolStripButton, e As EventArgs) Handles tabBoxes_btnResizeBox.Click
         enableResizeMode()
     End Sub
 
     'When the New Hurtbox button is clicked, switch the active editor mode over to 2 //
     'This redirects clicking on the sprite canvas to the creation of a new hurtbox
-    Private Sub tabBoxes_btnNewHurt_Click(sender As ToolStripButton, e As EventArgs)
+    Private Sub tabBoxes_btnNewHurt_Click(sender As ToolStripButton, e As EventArgs) Handles tabBoxes_btnNewHurt.Click
         enableAddHurtMode()
     End Sub
 
     'When the New Hitbox button is clicked, switch the active editor mode over to 3 //
     'This redirects clicking on the sprite canvas to the creation of a new hitbox
-    Private Sub tabBoxes_btnNewHit_Click(sender As ToolStripButton, e As EventArgs)
+    Private Sub tabBoxes_btnNewHit_Click(sender As ToolStripButton, e As EventArgs) Handles tabBoxes_btnNewHit.Click
         enableAddHitMode()
     End Sub
 
@@ -707,7 +708,8 @@ Partial Public Class Form1
 
     'Subroutine checks for active character and active animation frame, then writes in the associated image to the canvas // 
     'This includes all hurtboxes and hitboxes if either associated frame contains hurtboxes/hitboxes
-    Private Sub repaintCollisionBoxCanvas(sender As PictureBox, e As PaintEventArgs)
+    Private Sub repaintCollisionBoxCanvas(sender As PictureBox, e As PaintEventArgs) Handles tabBoxes_spriteBox.Paint
+        If Not loadedFile Then Exit Sub
         ' Sprite and boxes are composed off-screen, then drawn to the control in one call.
         Dim picCanvas As New Bitmap(CANVAS_WIDTH, CANVAS_HEIGHT)
         Dim graphics As Graphics = Graphics.FromImage(picCanvas)
@@ -863,7 +865,7 @@ Partial Public Class Form1
             Return True
         ElseIf (loadedFile = True) Then             'If no character file has been loaded for editing, disable these input shortcuts
             If (e.Modifiers = (Keys.Control + Keys.Shift) And e.KeyCode = Keys.S) Then
-                loadCharacter()
+                menuStrip.Focus()
                 saveFileAs()
                 Return True
             ElseIf (e.Modifiers = Keys.Control And e.KeyCode = Keys.S) Then

@@ -32,7 +32,6 @@ Partial Public Class Form1
         Dim selectBox As New Rectangle ' The box's dimensions
         selectBox.X = 0
         selectBox.Y = 0
-        Dim placeArea As Drawing.Point() ' Required parameter in the array. Shouldn't need to change this, even in the event that we add rotated projectiles.
 
         ' Paint all the projectiles
         Dim unit As GraphicsUnit = GraphicsUnit.Pixel
@@ -44,17 +43,10 @@ Partial Public Class Form1
                 Dim projectileImage As System.Drawing.Image = System.Drawing.Image.FromFile("characters/" & currentProjectile.spritesheet)
                 ' Stored offsets are shifted down by canvasOffset on screen, e.g. a y_offset of
                 ' -10 with a canvasOffset of 50 is drawn at y 40.
-                Dim topleft As New Point(currentProjectile.x_offset, currentProjectile.y_offset + canvasOffset)
-                Dim topright As New Point(currentProjectile.x_offset + currentProjectile.width, currentProjectile.y_offset + canvasOffset)
-                Dim btmleft As New Point(currentProjectile.x_offset, currentProjectile.y_offset + canvasOffset + currentProjectile.height)
                 placementBox = New Rectangle(currentProjectile.x_offset, canvasOffset + currentProjectile.y_offset, currentProjectile.width, currentProjectile.height)
                 selectBox.Width = currentProjectile.width
                 selectBox.Height = currentProjectile.height
-                ' DrawImage takes the top-left, top-right and bottom-left corners of the
-                ' destination and infers the fourth, so these three points give an unrotated width
-                ' by height rectangle.
-                placeArea = New Point() {topleft, topright, btmleft}
-                canvas.DrawImage(projectileImage, placeArea, selectBox, unit)
+                canvas.DrawImage(projectileImage, placementBox, selectBox, unit)
                 canvas.DrawRectangle(Pens.Black, placementBox)
             End If
             runs += 1
@@ -64,14 +56,10 @@ Partial Public Class Form1
         If activeCharacter.actionList(activeAction).frames(activeFrame).projectiles.Count > 0 Then
             Dim activeProjectileRef As Projectile = activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile)
             Dim projectileImage As System.Drawing.Image = System.Drawing.Image.FromFile("characters/" & activeProjectileRef.spritesheet)
-            Dim topleft As New Point(activeProjectileRef.x_offset, activeProjectileRef.y_offset + canvasOffset)
-            Dim topright As New Point(activeProjectileRef.x_offset + activeProjectileRef.width, activeProjectileRef.y_offset + canvasOffset)
-            Dim btmleft As New Point(activeProjectileRef.x_offset, activeProjectileRef.y_offset + canvasOffset + activeProjectileRef.height)
             placementBox = New Rectangle(activeProjectileRef.x_offset, canvasOffset + activeProjectileRef.y_offset, activeProjectileRef.width, activeProjectileRef.height)
             selectBox.Width = activeProjectileRef.width
             selectBox.Height = activeProjectileRef.height
-            placeArea = New Point() {topleft, topright, btmleft}
-            canvas.DrawImage(projectileImage, placeArea, selectBox, unit)
+            canvas.DrawImage(projectileImage, placementBox, selectBox, unit)
             canvas.DrawRectangle(Pens.Red, placementBox)
         End If
 

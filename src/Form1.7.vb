@@ -126,16 +126,4 @@ Partial Public Class Form1
         ' Drawn last so the white outline sits above the black outlines.
         canvas.DrawRectangle(Pens.White, boxX, boxY, boxWidth, boxHeight)
     End Sub
-    Private Sub changeBoxType(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabBoxes_radHitbox.Click, tabBoxes_radHurtbox.Click
-    End Sub
-    Private Sub inputHitBlockstun(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabBoxes_numBlockstun.ValueChanged
-    End Sub
-    Private Sub inputHitHistun(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabBoxes_numHitstun.ValueChanged
-    End Sub
-    Private Sub inputHitDamage(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabBoxes_numDamage.ValueChanged
-    End Sub
-    Private Sub inputHitKnockback(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabBoxes_numKnockback.ValueChanged
-    End Sub
-    Private Sub inputHitDizzyStun(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabBoxes_numDizzyStun.ValueChanged
-    End Sub
 End Class

@@ -19,16 +19,14 @@ Partial Public Class Form1
         Dim sourceRect As Rectangle
         ' Frames sit side by side in the sheet. For a width of 100, frame 3 starts at x = 300.
         Dim sourceX As Integer = activeCharacter.actionList(activeAction).width * frame
-        Dim upperLeft As New Point(0, canvasOffset)
-        Dim upperRight As New Point(activeCharacter.actionList(activeAction).width, canvasOffset)
-        Dim lowerLeft As New Point(0, canvasOffset + activeCharacter.actionList(activeAction).height)
+        Dim destRect As New Rectangle(0, canvasOffset, activeCharacter.actionList(activeAction).width, activeCharacter.actionList(activeAction).height)
         sourceRect = New Rectangle(sourceX, 0, activeCharacter.actionList(activeAction).width, activeCharacter.actionList(activeAction).height)
         Dim units As GraphicsUnit = GraphicsUnit.Pixel
 
         canvas.FillRectangle(Brushes.Lime, 0, canvasOffset, activeCharacter.actionList(activeAction).width, activeCharacter.actionList(activeAction).height)
-        ' The three points are upper-left, upper-right and lower-left. Here they give an unscaled
-        ' copy drawn at canvasOffset. The lime fill behind it shows the frame's bounds.
-        canvas.DrawImage(sprite, {upperLeft, upperRight, lowerLeft}, sourceRect, units)
+        ' The destination is the frame's own size, so the copy is unscaled and drawn at
+        ' canvasOffset. The lime fill behind it shows the frame's bounds.
+        canvas.DrawImage(sprite, destRect, sourceRect, units)
     End Sub
 #End Region
 
@@ -326,7 +324,7 @@ Partial Public Class Form1
             newFrame.duration = Convert.ToInt32(frameElement.Attribute("duration").Value)
             newFrame.cancelable = Convert.ToInt32(frameElement.Attribute("cancelable").Value)
             newFrame.move_x = Convert.ToInt32(frameElement.Attribute("move_x").Value)
-            newFrame.move_x = Convert.ToInt32(frameElement.Attribute("move_y").Value)
+            newFrame.move_y = Convert.ToInt32(frameElement.Attribute("move_y").Value)
             newFrame.sfxFilepath = frameElement.Attribute("sfx").Value
         Catch ex As Exception
             Return Nothing
