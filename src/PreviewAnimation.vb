@@ -31,6 +31,23 @@ Public Class PreviewAnimation
     Dim characterX As Integer
     Dim characterY As Integer
 
+    Public Sub New(characterName As String, previewedAction As Action)
+        InitializeComponent()
+
+        animAction = previewedAction
+        Me.Text = characterName + ": " + animAction.name + " - Preview Animation"
+        drawUnit = GraphicsUnit.Pixel
+
+        ' Same colours as the editor's collision boxes.
+        hurtBrush = New SolidBrush(Color.FromArgb(60, 0, 0, 255))
+        hitBrush = New SolidBrush(Color.FromArgb(60, 255, 0, 0))
+        activeProjectiles = New List(Of LoadedProjectile)
+
+        ' The stage is the picture that the designer puts in picGameScreen, drawn from its corner.
+        background = picGameScreen.Image
+        backgroundPoint = New Point(0, 0)
+    End Sub
+
     Private Sub PreviewAnimation_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         SetStyle(ControlStyles.UserPaint, True)
         SetStyle(ControlStyles.AllPaintingInWmPaint, True)
@@ -182,6 +199,20 @@ Public Class PreviewAnimation
 
         Return flattenedImage
     End Function
+
+    Private Sub drawCharacterSprite(ByRef canvas As Graphics)
+        ' Frames sit side by side on the sheet: with a width of 40, frame 2 is cut from x 80.
+        clipArea = New Rectangle(animAction.width * currentFrameID, 0, animAction.width, animAction.height)
+        If frameSprite IsNot Nothing Then frameSprite.Dispose()
+        frameSprite = New Bitmap(animAction.width, animAction.height)
+        Using frameCanvas As Graphics = Graphics.FromImage(frameSprite)
+            frameCanvas.DrawImage(spritesheet, New Rectangle(0, 0, animAction.width, animAction.height), clipArea, drawUnit)
+        End Using
+
+        ' Doubled like every other draw here: characterY 111 is drawn from pixel 222.
+        drawArea = New Rectangle(characterX * 2, characterY * 2, animAction.width * 2, animAction.height * 2)
+        canvas.DrawImage(frameSprite, drawArea)
+    End Sub
 
     Private Sub drawCollisionBoxes(ByRef canvas As Graphics)
         For Each temp_hurtbox In animAction.frames(currentFrameID).hurtboxes
