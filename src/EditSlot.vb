@@ -27,6 +27,7 @@ Public Class EditSlot
             .tabID = tabID
             .actionID = actionID
             .frameID = frameID
+            .projectileID = projectileID
             .boxType = boxType
             .boxID = boxID
         End With

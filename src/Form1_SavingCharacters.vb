@@ -405,7 +405,9 @@ Partial Public Class Form1
     End Function
 
     Private Function loadProjectileFromXML(projectElement As XElement) As Projectile
-        Dim newProjectile As Projectile = loadProjectileXML(projectElement.Attribute("filepath").Value)
+        Dim newProjectile As New Projectile
+        ' A projectile file that is missing or of another kind is left for checkAllProjectiles to name.
+        If tryXML("characters/" & projectElement.@filepath, "f849udjQMoh7") Then newProjectile = loadProjectileXML(projectElement.@filepath)
 
         Try
             newProjectile.filepath = projectElement.Attribute("filepath").Value

@@ -41,7 +41,9 @@ Public Class EditorTests
             File.WriteAllText(Path.Combine(chars, "broken.xml"), CharacterXml(moveY:="high"))
             File.WriteAllText(Path.Combine(chars, "nomug.xml"), CharacterXml(mugshot:="none.png"))
             File.WriteAllText(Path.Combine(chars, "nosfx.xml"), CharacterXml(sfx:="none.wav"))
-            For Each pair In {({"proj.xml", "Error"}), ({"broken.xml", "File Corrupted"}), ({"nomug.xml", "Invalid Mugshot"}), ({"nosfx.xml", "Invalid SFX"})}
+            File.WriteAllText(Path.Combine(chars, "noproj.xml"), CharacterXml().Replace("proj.xml", "none.xml"))
+            For Each pair In {({"proj.xml", "Error"}), ({"broken.xml", "File Corrupted"}), ({"nomug.xml", "Invalid Mugshot"}),
+                              ({"nosfx.xml", "Invalid SFX"}), ({"noproj.xml", "Invalid Projectile"})}
                 dialogs.Captions.Clear()
                 dialogs.FilePath = Path.Combine(chars, pair(0))
                 editor.menuFileOptionLoad.PerformClick()
@@ -229,12 +231,15 @@ Public Class EditorTests
             Dim second = punch().frames(0).projectiles(1)
             ' Added at x 0, y -166 (the canvas top); typed x 30, one pixel down by key, dragged 5 right and 3 down.
             Assert.Equal({35, -162, 90, 15}, {second.x_offset, second.y_offset, second.x_speed, second.y_speed})
+            PressKey(editor, Keys.Control Or Keys.Z)
+            Assert.Equal(1, GetField(editor, "activeProjectile"))
+            Assert.Equal({30, 15}, {punch().frames(0).projectiles(1).x_offset, punch().frames(0).projectiles(1).y_speed})
             PressKey(editor, Keys.ControlKey)
             Assert.Equal(0, GetField(editor, "activeProjectile"))
             editor.tabFrame_numProjectY.Value = 12
             Assert.Equal(12, punch().frames(0).projectiles(0).y_offset)
             editor.tabFrame_btnRemoveProjectile.PerformClick()
-            Assert.Equal(35, punch().frames(0).projectiles.Single().x_offset)
+            Assert.Equal(30, punch().frames(0).projectiles.Single().x_offset)
 
             dialogs.InputText = "none.xml"
             editor.tabFrame_btnAddProjectile.PerformClick()
