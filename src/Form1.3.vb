@@ -301,10 +301,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub selectActionFromList(sender As ListBox, e As EventArgs) Handles tabAction_listActions.Click
-        ' The frame and box selection are reset before loadNewSprite and updateActionFields read
-        ' them.
+        ' The frame, box and projectile selection are reset before loadNewSprite and
+        ' updateActionFields read them.
         activeFrame = 0
         activeBoxID = 0
+        activeProjectile = 0
         activeAction = sender.SelectedIndex
         loadNewSprite()
         updateActionFields()
@@ -366,6 +367,7 @@ Partial Public Class Form1
             loadNewSprite()
             activeFrame = 0
             activeBoxID = 0
+            activeProjectile = 0
             saveEditData()
             updateActionFields()
         End If
@@ -390,6 +392,9 @@ Partial Public Class Form1
             ' Matching is by name, so a different action with the same name is also reset to 0.
             If activeCharacter.actionList(actionIndex).name = deletedAction.name Then
                 defaultActionIDs(i) = 0
+            ElseIf actionIndex > activeCharacter.actionList.IndexOf(deletedAction) Then
+                ' RemoveAt moves every later action down by one.
+                defaultActionIDs(i) = actionIndex - 1
             End If
         Next
 
@@ -523,6 +528,7 @@ Partial Public Class Form1
         ' jumps to 3.
         If sender.Maximum > 1 Then
             activeBoxID = 0
+            activeProjectile = 0
             ' Setting Value here raises ValueChanged again; that second pass matches neither
             ' branch and just loads the frame.
             If sender.Value = sender.Maximum Then

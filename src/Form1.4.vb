@@ -70,6 +70,7 @@ Partial Public Class Form1
             ' does not index past the shortened list.
             If activeFrame = activeCharacter.actionList(activeAction).frames.Count - 1 Then
                 activeFrame -= 1
+                activeProjectile = 0
             End If
 
             activeCharacter.actionList(activeAction).frames.RemoveAt(activeCharacter.actionList(activeAction).frames.Count - 1)
@@ -778,6 +779,7 @@ Partial Public Class Form1
 
         activeBoxType = 0
         activeBoxID = 0
+        activeProjectile = 0
 
         ' The copied boxes and their source action belong to the previous file, so pasting is
         ' disabled and the copies are dropped.

@@ -98,9 +98,10 @@ Partial Public Class Form1
         Else
             activeFrame += 1
         End If
-        ' Box indexes belong to a frame, so the selection goes back to the first box of the new
-        ' frame.
+        ' Box and projectile indexes belong to a frame, so the selection goes back to the first
+        ' box and projectile of the new frame.
         activeBoxID = 0
+        activeProjectile = 0
         updateFrameFields()
         Me.Controls.Find(controlName, True)(0).Focus()
     End Sub
@@ -119,10 +120,10 @@ Partial Public Class Form1
         ' projectile stays inside the canvas.
         If e.KeyCode = Keys.Left And healthbox.X > 0 Then activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).x_offset -= 1
         If e.KeyCode = Keys.Right And healthbox.X + healthbox.Width < CANVAS_WIDTH Then activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).x_offset += 1
-        ' The top limit is -canvasOffset, the drawn top edge; the bottom limit here is
-        ' CANVAS_HEIGHT.
+        ' The top limit is -canvasOffset, the drawn top edge; the bottom limit is the action's
+        ' height, as for the boxes.
         If e.KeyCode = Keys.Up And healthbox.Y > -1 * canvasOffset Then activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).y_offset -= 1
-        If e.KeyCode = Keys.Down And healthbox.Y + healthbox.Height < CANVAS_HEIGHT Then activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).y_offset += 1
+        If e.KeyCode = Keys.Down And healthbox.Y + healthbox.Height < activeCharacter.actionList(activeAction).height Then activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).y_offset += 1
     End Sub
 
 #End Region
@@ -161,6 +162,16 @@ Partial Public Class Form1
                 enableMoveMode()
             End If
 
+            ' The limits are opened first, so no value of the box about to be shown is clipped to
+            ' the previous box's limits; updateBoxNumBoundaries sets this box's limits after. The
+            ' values are set through Value, which Mono applies at once (a Text it may not parse
+            ' until later, after the new limits have clipped the previous box's value).
+            tabBoxes_numX.Maximum = CANVAS_WIDTH
+            tabBoxes_numY.Minimum = -1 * canvasOffset
+            tabBoxes_numY.Maximum = CANVAS_HEIGHT
+            tabBoxes_numWidth.Maximum = CANVAS_WIDTH
+            tabBoxes_numHeight.Maximum = CANVAS_HEIGHT
+
             ' Write the data from the hurtbox/hitbox in the appropriate area.
             ' For simplicity, we're fetching the value only once per call instead of multiple times.
             If activeBoxType = 0 Then
@@ -172,10 +183,10 @@ Partial Public Class Form1
 
                 ' All the Hit stuff is disabled, so we'll clear it, to avoid copying the properties of the last edited hitbox.
                 tabBoxes_lblMaxBox.Text = "/ " + activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count.ToString
-                tabBoxes_numX.Text = activeBox.x_offset
-                tabBoxes_numY.Text = activeBox.y_offset
-                tabBoxes_numWidth.Text = activeBox.width
-                tabBoxes_numHeight.Text = activeBox.height
+                tabBoxes_numX.Value = activeBox.x_offset
+                tabBoxes_numY.Value = activeBox.y_offset
+                tabBoxes_numWidth.Value = activeBox.width
+                tabBoxes_numHeight.Value = activeBox.height
                 ' A hurtbox has no hit properties, so these are blanked to avoid showing the last
                 ' hitbox's values.
                 tabBoxes_numDamage.Text = ""
@@ -198,10 +209,10 @@ Partial Public Class Form1
                 tabBoxes_numCycleBoxes.Value = activeBoxID + 1
 
                 tabBoxes_lblMaxBox.Text = "/ " + activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count.ToString
-                tabBoxes_numX.Text = activeBox.x_offset
-                tabBoxes_numY.Text = activeBox.y_offset
-                tabBoxes_numWidth.Text = activeBox.width
-                tabBoxes_numHeight.Text = activeBox.height
+                tabBoxes_numX.Value = activeBox.x_offset
+                tabBoxes_numY.Value = activeBox.y_offset
+                tabBoxes_numWidth.Value = activeBox.width
+                tabBoxes_numHeight.Value = activeBox.height
                 tabBoxes_numDamage.Text = activeBox.damage
                 tabBoxes_numHitstun.Text = activeBox.hitstun
                 tabBoxes_numBlockstun.Text = activeBox.blockstun

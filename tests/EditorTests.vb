@@ -135,13 +135,12 @@ Public Class EditorTests
             editor.tabAction_listActions.SelectedIndex = 1
             Raise(editor.tabAction_listActions, "OnClick")
             Assert.Equal("Kick", editor.tabAction_txtName.Text)
-            editor.tabAction_btnRemoveAction.PerformClick()
-            Assert.Equal({"Punch"}, editor.tabAction_listActions.Items.Cast(Of String)().ToArray())
-            Assert.Equal({0, 0}, {Loaded(editor).defaultActions("walk"), Loaded(editor).defaultActions("victory")})
+            editor.tabAction_listActions.SelectedIndex = 0
+            Raise(editor.tabAction_listActions, "OnClick")
 
             TypeAndLeave(editor.tabAction_txtName, "Jab")
             TypeAndLeave(editor.tabAction_txtFilepath, "none.png")
-            Assert.Equal({"Delete Action", "Invalid Spritesheet"}, dialogs.Captions.ToArray())
+            Assert.Equal({"Invalid Spritesheet"}, dialogs.Captions.ToArray())
             Assert.Equal("sheet.png", editor.tabAction_txtFilepath.Text)
 
             TypeAndLeave(editor.tabAction_numHeight, "80")
@@ -159,6 +158,17 @@ Public Class EditorTests
             PressKey(editor, Keys.Right)
             action = Loaded(editor).actionList(0)
             Assert.Equal({"Jab", "2", "-1", "2"}, {action.name, action.condition.ToString(), action.multiHit.ToString(), action.x_offset.ToString()})
+
+            ' Removing the first action: the defaults on Kick follow it down to 0, those on Jab reset.
+            editor.tabAction_btnRemoveAction.PerformClick()
+            Assert.Equal({"Kick"}, editor.tabAction_listActions.Items.Cast(Of String)().ToArray())
+            Assert.Equal({0, 0}, {Loaded(editor).defaultActions("walk"), Loaded(editor).defaultActions("intro")})
+            editor.tabControl.SelectedIndex = 0
+            Assert.Equal("Kick", editor.tabChar_cmbVictory.Text)
+            PressKey(editor, Keys.Control Or Keys.S)
+            editor.menuFileOptionLoad.PerformClick()
+            Assert.Equal({"Delete Action", ""}, dialogs.Captions.Skip(1).ToArray())
+            Assert.Equal("Kick", Loaded(editor).actionList.Single().name)
         End Using
     End Sub
 
@@ -215,6 +225,15 @@ Public Class EditorTests
             editor.tabFrame_btnRemoveLastFrame.PerformClick()
             Assert.Equal(3, punch().frames.Count)
 
+            ' Frame 3 gets one projectile; at its lowest place (60 high action, 16 high projectile)
+            ' Down does nothing.
+            dialogs.InputText = "proj.xml"
+            editor.tabFrame_btnAddProjectile.PerformClick()
+            editor.tabFrame_numProjectY.Value = editor.tabFrame_numProjectY.Maximum
+            editor.tabFrame_btnAddFrame.Focus()
+            PressKey(editor, Keys.Down)
+            Assert.Equal(44, punch().frames(2).projectiles(0).y_offset)
+
             editor.tabFrame_numCycleFrame.Value = 1
             dialogs.InputText = "proj.xml"
             editor.tabFrame_btnAddProjectile.PerformClick()
@@ -234,17 +253,28 @@ Public Class EditorTests
             PressKey(editor, Keys.Control Or Keys.Z)
             Assert.Equal(1, GetField(editor, "activeProjectile"))
             Assert.Equal({30, 15}, {punch().frames(0).projectiles(1).x_offset, punch().frames(0).projectiles(1).y_speed})
+            ' The second projectile is selected; frame 3 has only one, which is shown.
+            editor.tabFrame_numCycleFrame.Value = 3
+            Assert.Equal(44D, editor.tabFrame_numProjectY.Value)
+            editor.tabFrame_numCycleFrame.Value = 1
             PressKey(editor, Keys.ControlKey)
-            Assert.Equal(0, GetField(editor, "activeProjectile"))
+            Assert.Equal(1, GetField(editor, "activeProjectile"))
             editor.tabFrame_numProjectY.Value = 12
-            Assert.Equal(12, punch().frames(0).projectiles(0).y_offset)
+            Assert.Equal(12, punch().frames(0).projectiles(1).y_offset)
             editor.tabFrame_btnRemoveProjectile.PerformClick()
-            Assert.Equal(30, punch().frames(0).projectiles.Single().x_offset)
+            Assert.Equal(10, punch().frames(0).projectiles.Single().x_offset)
 
             dialogs.InputText = "none.xml"
             editor.tabFrame_btnAddProjectile.PerformClick()
             Assert.Equal("Invalid Projectile", dialogs.Captions.Last())
             Assert.Equal(1, punch().frames(0).projectiles.Count)
+
+            ' With the second projectile selected, a loaded file starts at its first one.
+            dialogs.InputText = "proj.xml"
+            editor.tabFrame_btnAddProjectile.PerformClick()
+            editor.menuFileOptionLoad.PerformClick()
+            editor.tabControl.SelectedIndex = 2
+            Assert.Equal(10D, editor.tabFrame_numProjectX.Value)
         End Using
     End Sub
 
@@ -273,19 +303,22 @@ Public Class EditorTests
             editor.tabControl.SelectedIndex = 3
             editor.tabBoxes_pnlBoxProperties.Focus()
             PressKey(editor, Keys.C)
-            For Each corner In {New Point(140, 150), New Point(100, 100)}
+            For Each corner In {New Point(140, 160), New Point(100, 100)}
                 Raise(editor.tabBoxes_spriteBox, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, corner.X, corner.Y, 0))
             Next
-            ' The canvas floor is at y 166, so a box drawn from y 100 stands at -66.
+            ' The canvas floor is at y 166, so a box drawn from y 100 stands at -66. Its height is
+            ' above the shown box's limit (55), and is kept.
             Dim made = frame(0).hurtboxes(1)
-            Assert.Equal({100, -66, 40, 50}, {made.x_offset, made.y_offset, made.width, made.height})
+            Assert.Equal({100, -66, 40, 60}, {made.x_offset, made.y_offset, made.width, made.height})
             PressKey(editor, Keys.Right)
             PressKey(editor, Keys.X)
             PressKey(editor, Keys.Down)
             editor.tabBoxes_numY.Value = -60
-            Assert.Equal({101, -60, 40, 51}, {made.x_offset, made.y_offset, made.width, made.height})
+            Assert.Equal({101, -60, 40, 61}, {made.x_offset, made.y_offset, made.width, made.height})
             PressKey(editor, Keys.ShiftKey)
             Assert.Equal(0, GetField(editor, "activeBoxID"))
+            Dim first = frame(0).hurtboxes(0)
+            Assert.Equal({5, 5, 20, 30}, {first.x_offset, first.y_offset, first.width, first.height})
 
             PressKey(editor, Keys.ControlKey)
             Assert.Equal("10", editor.tabBoxes_numDamage.Text)
