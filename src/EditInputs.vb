@@ -88,8 +88,10 @@ picPunchHard.MouseUp, picPunchLight.MouseUp, picPunchMedium.MouseUp
         End If
     End Sub
 
-    Private Sub disableInputDeletion(sender As Object, e As EventArgs)
-        If Not btnDeleteSelectedInput.Focused Then
+    Private Sub disableInputDeletion(sender As Object, e As EventArgs) Handles listInputs.Leave
+        ' Mono raises Leave before the control taking the focus is Focused, but after it is the
+        ' ActiveControl.
+        If ActiveControl IsNot btnDeleteSelectedInput Then
             listInputs.SelectedIndex = -1
             btnDeleteSelectedInput.Enabled = False
         End If
@@ -286,9 +288,9 @@ picPunchHard.MouseUp, picPunchLight.MouseUp, picPunchMedium.MouseUp
         Next
         listInputs.TopIndex = listInputs.Items.Count - 1
 
-        If listInputs.Items.Count <= 0 Then
-            btnDeleteSelectedInput.Enabled = False
-        End If
+        ' The refilled list has no selection, so there is nothing to delete until one is made
+        ' (Mono's step arrows take no focus, so cycling the step does not leave the list).
+        btnDeleteSelectedInput.Enabled = False
     End Sub
 
     Private Sub discardEmptyInputSteps()

@@ -47,6 +47,8 @@ Partial Public Class Form1
         keysPressed += 1
 
         If callGeneralShortcut(e) Then
+            ' The shortcut is handled, so the key does not reach the focused control.
+            e.SuppressKeyPress = True
             Exit Sub
 
         ElseIf loadedFile _

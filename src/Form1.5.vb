@@ -107,6 +107,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub saveEditData()
+        ' Any other edit ends a run of changes to one number box.
+        lastControlName = ""
         Dim currentEdit As EditSlot = getEditData()
         undoStack.Push(currentEdit.Clone())
         If undoStack.Count > 1 Then menuEditOptionUndo.Enabled = True
@@ -136,6 +138,7 @@ Partial Public Class Form1
         ' exactly.
         redoStack.Push(undoStack.Peek().Clone())
         menuEditOptionRedo.Enabled = True
+        lastControlName = ""
         ' The top of undoStack is always the current state, so the popped slot supplies the tab
         ' and selection while the new top supplies the restored character. This needs at least two
         ' entries, which the Enabled check below keeps.
@@ -157,6 +160,7 @@ Partial Public Class Form1
         getDataFromPastEdit(redoStack.Peek().Clone(), redoStack.Peek().Clone())
         undoStack.Push(redoStack.Pop().Clone())
         menuEditOptionUndo.Enabled = True
+        lastControlName = ""
         If redoStack.Count < 1 Then menuEditOptionRedo.Enabled = False
     End Sub
 

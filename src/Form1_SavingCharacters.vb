@@ -56,6 +56,7 @@ Partial Public Class Form1
         End If
 
         saveEditData()
+        lastControlName = sender.Name
     End Sub
 #End Region
 
@@ -94,9 +95,12 @@ Partial Public Class Form1
                 Dim charFile As New XDocument
                 charFile = XDocument.Load(xmlFilepath)
 
-                ' This first parse goes into the scratch list. The action list in use is only
-                ' cleared and refilled after the file has parsed and all its external files have
-                ' been found.
+                ' This first parse goes into the scratch list and into a copy of the open
+                ' character. The action list in use is only cleared and refilled after the file has
+                ' parsed and all its external files have been found; a refused file puts the open
+                ' character back.
+                Dim openCharacter As Character = activeCharacter
+                activeCharacter = openCharacter.Clone()
                 If setAttributes(charFile, tempActionList) = True Then
                     If checkAllExternalFiles(tempActionList) = True Then
                         resetEditorVariables()
@@ -129,7 +133,11 @@ Partial Public Class Form1
                         unsavedData = False
 
                         updateCharFields()
+                    Else
+                        activeCharacter = openCharacter
                     End If
+                Else
+                    activeCharacter = openCharacter
                 End If
 
                 ' The scratch list is emptied whether or not the load succeeded; it only holds
@@ -154,6 +162,8 @@ Partial Public Class Form1
             Dim charFile As New XDocument
             charFile = XDocument.Load(charpath)
 
+            Dim openCharacter As Character = activeCharacter
+            activeCharacter = openCharacter.Clone()
             If setAttributes(charFile, tempActionList) = True Then
                 If checkAllExternalFiles(tempActionList) = True Then
                     resetEditorVariables()
@@ -178,7 +188,11 @@ Partial Public Class Form1
                     unsavedData = False
 
                     updateCharFields()
+                Else
+                    activeCharacter = openCharacter
                 End If
+            Else
+                activeCharacter = openCharacter
             End If
 
             tempActionList.Clear() ' Clear after setting editor variables

@@ -36,12 +36,14 @@ Public Class EditorTests
     <Fact>
     Public Sub LoadRefusesOtherKindsBrokenFilesAndMissingExternals()
         Using dialogs As New DialogDriver
-            Dim chars = NewWorkFolder()
-            Dim editor = StartEditor()
-            File.WriteAllText(Path.Combine(chars, "broken.xml"), CharacterXml(moveY:="high"))
-            File.WriteAllText(Path.Combine(chars, "nomug.xml"), CharacterXml(mugshot:="none.png"))
-            File.WriteAllText(Path.Combine(chars, "nosfx.xml"), CharacterXml(sfx:="none.wav"))
-            File.WriteAllText(Path.Combine(chars, "noproj.xml"), CharacterXml().Replace("proj.xml", "none.xml"))
+            Dim editor = StartWithTester(dialogs)
+            Dim chars = Path.GetDirectoryName(dialogs.FilePath)
+            ' The refused files name another character, so what they leave behind shows.
+            Dim other = Function(xml As String) xml.Replace("Tester", "Other").Replace("1000", "5")
+            File.WriteAllText(Path.Combine(chars, "broken.xml"), other(CharacterXml(moveY:="high")))
+            File.WriteAllText(Path.Combine(chars, "nomug.xml"), other(CharacterXml(mugshot:="none.png")))
+            File.WriteAllText(Path.Combine(chars, "nosfx.xml"), other(CharacterXml(sfx:="none.wav")))
+            File.WriteAllText(Path.Combine(chars, "noproj.xml"), other(CharacterXml().Replace("proj.xml", "none.xml")))
             For Each pair In {({"proj.xml", "Error"}), ({"broken.xml", "File Corrupted"}), ({"nomug.xml", "Invalid Mugshot"}),
                               ({"nosfx.xml", "Invalid SFX"}), ({"noproj.xml", "Invalid Projectile"})}
                 dialogs.Captions.Clear()
@@ -49,8 +51,11 @@ Public Class EditorTests
                 editor.menuFileOptionLoad.PerformClick()
                 Pump()
                 Assert.Equal({pair(1)}, dialogs.Captions.ToArray())
-                Assert.False(editor.tabControl.Visible)
             Next
+            PressKey(editor, Keys.Control Or Keys.S)
+            Assert.Contains("name=""Tester"" stamina=""1000""", File.ReadAllText(Path.Combine(chars, "tester.xml")))
+            TypeAndLeave(editor.tabChar_txtName, "Renamed")
+            Assert.Equal({"Renamed", "mug.png"}, {Loaded(editor).name, Loaded(editor).mugFile})
         End Using
     End Sub
 
@@ -101,6 +106,32 @@ Public Class EditorTests
             editor.menuEditOptionRedo.PerformClick()
             Assert.Equal("Jab", Loaded(editor).actionList(0).name)
             Assert.False(editor.menuEditOptionRedo.Enabled)
+
+            ' Typed into the name box, then Ctrl+Z with the caret back in it: the box's own undo
+            ' history must not act on top of the editor's.
+            editor.tabAction_txtName.Focus()
+            XdoKeys(editor, "End BackSpace BackSpace BackSpace K")
+            editor.tabAction_listActions.Focus()
+            Pump()
+            Assert.Equal("K", Loaded(editor).actionList(0).name)
+            editor.tabAction_txtName.Focus()
+            XdoKeys(editor, "ctrl+z")
+            Assert.Equal("Jab", editor.tabAction_txtName.Text)
+
+            ' Repeated changes to one number box are one step; an edit or an undo between them ends
+            ' the run.
+            editor.tabControl.SelectedIndex = 0
+            editor.tabChar_numSpeed.UpButton()
+            editor.tabChar_numSpeed.UpButton()
+            PressKey(editor, Keys.Control Or Keys.Z)
+            Assert.Equal(80, Loaded(editor).speed)
+            editor.tabChar_numSpeed.UpButton()
+            TypeAndLeave(editor.tabChar_txtName, "Between")
+            For Each afterUndo In {False, True}
+                editor.tabChar_numSpeed.UpButton()
+                PressKey(editor, Keys.Control Or Keys.Z)
+                Assert.Equal({"90", "Between"}, {Loaded(editor).speed.ToString(), Loaded(editor).name})
+            Next
         End Using
     End Sub
 
@@ -355,8 +386,14 @@ Public Class EditorTests
                                                  Raise(inputs.picPunchLight, "OnClick")
                                                  Raise(inputs.picPunchLight, "OnClick")
                                                  inputs.btnAddInputStep.PerformClick()
-                                                 inputs.numCycleInputSteps.Value = 1
+                                                 inputs.numCycleInputSteps.Value = 2
+                                                 inputs.listInputs.Focus()
+                                                 inputs.listInputs.SelectedIndex = 1
+                                                 inputs.numCycleInputSteps.DownButton()
+                                                 inputs.btnDeleteSelectedInput.PerformClick()
+                                                 inputs.listInputs.Focus()
                                                  inputs.listInputs.SelectedIndex = 0
+                                                 inputs.btnDeleteSelectedInput.Focus()
                                                  inputs.btnDeleteSelectedInput.PerformClick()
                                                  Raise(inputs.picKickHard, "OnClick")
                                                  inputs.numExecutionPriority.Value = 3

@@ -129,6 +129,15 @@ Module Harness
         Raise(form, "OnKeyUp", New KeyEventArgs(key And Keys.KeyCode))
     End Sub
 
+    ' Real key presses (xdotool key names) to the form's focused control, as a user types them.
+    Sub XdoKeys(form As Form, keys As String)
+        Dim xdotool = Process.Start(New ProcessStartInfo("xdotool", "search --name """ + form.Text + """ windowfocus --sync key --delay 30 " + keys) With {.UseShellExecute = False})
+        Do Until xdotool.HasExited
+            Pump(20)
+        Loop
+        Pump()
+    End Sub
+
     Function Pixel(canvas As Control, x As Integer, y As Integer) As Color
         Using image As New Bitmap(canvas.Width, canvas.Height)
             canvas.DrawToBitmap(image, New Rectangle(0, 0, canvas.Width, canvas.Height))
@@ -180,7 +189,14 @@ Public Class DialogDriver
             ElseIf OnDialog.ContainsKey(name) Then
                 handled.Add(dialog)
                 Dim answer = OnDialog(name)
-                dialog.BeginInvoke(New MethodInvoker(Sub() answer(dialog)))
+                ' A step that throws closes its dialog, so the test fails instead of waiting on it.
+                dialog.BeginInvoke(New MethodInvoker(Sub()
+                                                         Try
+                                                             answer(dialog)
+                                                         Catch
+                                                             dialog.Close()
+                                                         End Try
+                                                     End Sub))
             End If
         Next
     End Sub
