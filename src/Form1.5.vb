@@ -138,7 +138,6 @@ Partial Public Class Form1
         ' exactly.
         redoStack.Push(undoStack.Peek().Clone())
         menuEditOptionRedo.Enabled = True
-        lastControlName = ""
         ' The top of undoStack is always the current state, so the popped slot supplies the tab
         ' and selection while the new top supplies the restored character. This needs at least two
         ' entries, which the Enabled check below keeps.
@@ -160,7 +159,6 @@ Partial Public Class Form1
         getDataFromPastEdit(redoStack.Peek().Clone(), redoStack.Peek().Clone())
         undoStack.Push(redoStack.Pop().Clone())
         menuEditOptionUndo.Enabled = True
-        lastControlName = ""
         If redoStack.Count < 1 Then menuEditOptionRedo.Enabled = False
     End Sub
 
@@ -170,6 +168,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub getDataFromPastEdit(ByVal currentEdit As EditSlot, ByVal pastEdit As EditSlot)
+        ' An undo or redo ends a run of changes to one number box.
+        lastControlName = ""
         activeCharacter = Nothing
         activeCharacter = pastEdit.charData.Clone()
 
