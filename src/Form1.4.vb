@@ -347,9 +347,11 @@ Partial Public Class Form1
     Private Sub cycleBoxes(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numCycleBoxes.ValueChanged
         ' Maximum and Minimum act as wrap points one step past the real range. Values 1 to Maximum
         ' - 1 are box numbers, so with 3 boxes (Maximum 4, Minimum 0) stepping up to 4 shows box 1
-        ' and stepping down to 0 shows box 3. Only a focused control reacts, so values set from
-        ' code do not move the selection.
-        If (loadedFile = True And sender.Maximum > 0 And sender.Focused = True) Then
+        ' and stepping down to 0 shows box 3. Only a focused control, or one whose arrows are being
+        ' clicked (which Mono does not focus), reacts, so values set from code do not move the
+        ' selection.
+        Dim clicked = Control.MouseButtons = MouseButtons.Left And sender.ClientRectangle.Contains(sender.PointToClient(Control.MousePosition))
+        If (loadedFile = True And sender.Maximum > 0 And (sender.Focused = True Or clicked)) Then
             If (sender.Value = sender.Maximum) Then
                 sender.Value = 1
             ElseIf (sender.Value = sender.Minimum) Then

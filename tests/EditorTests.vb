@@ -350,6 +350,15 @@ Public Class EditorTests
             Assert.Equal(0, GetField(editor, "activeBoxID"))
             Dim first = frame(0).hurtboxes(0)
             Assert.Equal({5, 5, 20, 30}, {first.x_offset, first.y_offset, first.width, first.height})
+            ' Clicks on the cycle box's arrows, which do not focus it under Mono: up, up (wrapping to
+            ' box 1), then down (wrapping to the last box).
+            Dim cycle = editor.tabBoxes_numCycleBoxes
+            Dim arrows = cycle.Controls.Cast(Of Control)().First(Function(c) Not TypeOf c Is TextBoxBase)
+            For Each clickAt In {({arrows.Height \ 4, 1}), ({arrows.Height \ 4, 0}), ({arrows.Height * 3 \ 4, 1})}
+                XdoClick(arrows, arrows.Width \ 2, clickAt(0))
+                Assert.Equal({clickAt(1), clickAt(1) + 1}, {CInt(GetField(editor, "activeBoxID")), CInt(cycle.Value)})
+                Assert.Equal(frame(0).hurtboxes(clickAt(1)).x_offset, editor.tabBoxes_numX.Value)
+            Next
 
             PressKey(editor, Keys.ControlKey)
             Assert.Equal("10", editor.tabBoxes_numDamage.Text)

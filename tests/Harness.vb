@@ -131,7 +131,17 @@ Module Harness
 
     ' Real key presses (xdotool key names) to the form's focused control, as a user types them.
     Sub XdoKeys(form As Form, keys As String)
-        Dim xdotool = Process.Start(New ProcessStartInfo("xdotool", "search --name """ + form.Text + """ windowfocus --sync key --delay 30 " + keys) With {.UseShellExecute = False})
+        Xdo("search --name """ + form.Text + """ windowfocus --sync key --delay 30 " + keys)
+    End Sub
+
+    ' A real click of the left button at a point of a control, as a user clicks it.
+    Sub XdoClick(target As Control, x As Integer, y As Integer)
+        Dim point = target.PointToScreen(New Point(x, y))
+        Xdo(String.Format("mousemove {0} {1} click 1", point.X, point.Y))
+    End Sub
+
+    Private Sub Xdo(arguments As String)
+        Dim xdotool = Process.Start(New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False})
         Do Until xdotool.HasExited
             Pump(20)
         Loop
