@@ -47,6 +47,7 @@ Partial Public Class Form1
                 selectBox.Width = currentProjectile.width
                 selectBox.Height = currentProjectile.height
                 canvas.DrawImage(projectileImage, placementBox, selectBox, unit)
+                projectileImage.Dispose()
                 canvas.DrawRectangle(Pens.Black, placementBox)
             End If
             runs += 1
@@ -60,6 +61,7 @@ Partial Public Class Form1
             selectBox.Width = activeProjectileRef.width
             selectBox.Height = activeProjectileRef.height
             canvas.DrawImage(projectileImage, placementBox, selectBox, unit)
+            projectileImage.Dispose()
             canvas.DrawRectangle(Pens.Red, placementBox)
         End If
 

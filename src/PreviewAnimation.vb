@@ -72,6 +72,7 @@ Public Class PreviewAnimation
 
         combinedImage = combineImages()
         e.Graphics.DrawImage(combinedImage, backgroundPoint)
+        combinedImage.Dispose()
     End Sub
 
 

@@ -37,6 +37,12 @@ Public Class PreviewAnimationTests
                 Assert.Equal(Color.Lime.ToArgb(), picture.GetPixel(70, 420).ToArgb())
                 Assert.NotEqual(Color.Lime.ToArgb(), picture.GetPixel(90, 420).ToArgb())
             End Using
+            ' Each repaint's picture of the stage (768 x 452, 1.4 MB) is released after it is shown.
+            Dim before = Process.GetCurrentProcess().WorkingSet64
+            For i = 1 To 100
+                preview.picGameScreen.Refresh()
+            Next
+            Assert.InRange(Process.GetCurrentProcess().WorkingSet64 - before, Long.MinValue, 50000000L)
         End Using
     End Sub
 
