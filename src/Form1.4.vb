@@ -678,7 +678,8 @@ Partial Public Class Form1
 
     'Enable recording the mouse's track for the purposes of moving or resizing boxes in the edit canvas
     Private Sub dragMouseOnBox(sender As Object, e As MouseEventArgs) Handles tabBoxes_spriteBox.MouseMove
-        If (mouseHeld = True) Then
+        ' A box deleted while the button is held leaves nothing to drag.
+        If (mouseHeld = True) And Not checkNoBoxes() Then
             Dim activeBox As Rectangle
             If (activeBoxType = 0) Then
                 ' The box's current bounds are passed to dragBox and scaleBox as a Rectangle.

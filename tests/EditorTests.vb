@@ -371,7 +371,11 @@ Public Class EditorTests
             Assert.Equal({20, 6, 1, 2}, {hit.damage, hit.knockback, hit.lowBlock, hit.effect})
 
             editor.tabBoxes_btnCopyBoxes.PerformClick()
+            ' Deleted while the button is held on the canvas: the rest of the drag has no box.
+            Raise(editor.tabBoxes_spriteBox, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 20, 180, 0))
             PressKey(editor, Keys.Delete)
+            Raise(editor.tabBoxes_spriteBox, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 25, 185, 0))
+            Raise(editor.tabBoxes_spriteBox, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 25, 185, 0))
             Assert.Empty(frame(0).hitboxes)
             editor.tabControl.SelectedIndex = 2
             editor.tabFrame_numCycleFrame.Value = 2
