@@ -415,13 +415,13 @@ Partial Public Class Form1
     End Sub
 
     Private Sub editInputs()
-        Dim inputForm As New EditInputs(activeCharacter.actionList(activeAction))
+        Dim inputForm As New EditInputs(activeCharacter.actionList(activeAction).Clone())
         inputForm.ShowDialog()
         ' The action is replaced only when the dialog closed with OK, and cancelling leaves it
         ' untouched.
         If inputForm.clickedOK Then
             activeCharacter.actionList(activeAction) = inputForm.editedAction
-            unsavedData = True
+            saveEditData()
         End If
     End Sub
 

@@ -418,17 +418,25 @@ Public Class EditorTests
             Dim punch = Loaded(editor).actionList(0)
             Assert.Equal({"Hard Kick", "Up+Light Punch"}, punch.inputList.Select(Function(st) String.Join("+", st.inputs)).ToArray())
             Assert.Equal({3, 5, 1}, {punch.priority, punch.meterGain, punch.proximity})
+            ' OK is one step back and forward.
+            PressKey(editor, Keys.Control Or Keys.Z)
+            Assert.Equal({"down"}, Loaded(editor).actionList(0).inputList.Select(Function(st) String.Join("+", st.inputs)).ToArray())
+            PressKey(editor, Keys.Control Or Keys.Y)
 
             dialogs.OnDialog("EditInputs") = Sub(f)
                                                  Dim inputs = CType(f, EditInputs)
                                                  inputs.btnRemoveInputStep.PerformClick()
+                                                 Raise(inputs.picDown, "OnClick")
+                                                 inputs.numExecutionPriority.Value = 4
                                                  inputs.btnCancel.PerformClick()
                                              End Sub
             dialogs.Answer = DialogResult.OK
             editor.tabControl.SelectedIndex = 1
             editor.tabAction_btnEditInputs.PerformClick()
             Assert.Equal({"Cancel Edit"}, dialogs.Captions.ToArray())
-            Assert.Equal(2, Loaded(editor).actionList(0).inputList.Count)
+            punch = Loaded(editor).actionList(0)
+            Assert.Equal({"Hard Kick", "Up+Light Punch"}, punch.inputList.Select(Function(st) String.Join("+", st.inputs)).ToArray())
+            Assert.Equal(3, punch.priority)
         End Using
     End Sub
 End Class
