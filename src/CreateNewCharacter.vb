@@ -289,6 +289,7 @@ Public Class CreateNewCharacter
             ' used for ImageLocation. FromFile throws on a missing file or unreadable image, and
             ' any such exception counts as invalid.
             Dim foo = Image.FromFile("characters/" + filepath)
+            foo.Dispose()
             Return True
         Catch ex As Exception
             MessageBox.Show("The character's mugshot doesn't exist or is not a valid image file:" + Environment.NewLine + Environment.NewLine + "characters/" + filepath,

@@ -518,6 +518,7 @@ Partial Public Class Form1
         buffer = Nothing
 
         e.Graphics.DrawImage(bitmap, 0, 0)
+        bitmap.Dispose()
 
     End Sub
 

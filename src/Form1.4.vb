@@ -334,6 +334,7 @@ Partial Public Class Form1
         graphics = Nothing
 
         e.Graphics.DrawImage(canvas, 0, 0)
+        canvas.Dispose()
     End Sub
 
 #End Region
@@ -726,6 +727,7 @@ Partial Public Class Form1
         graphics = Nothing
 
         e.Graphics.DrawImage(picCanvas, 0, 0)
+        picCanvas.Dispose()
     End Sub
 
 #End Region

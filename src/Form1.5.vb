@@ -262,7 +262,9 @@ Partial Public Class Form1
         tabChar_txtMugshot.Text = activeCharacter.mugFile
         ' Paths are relative to the characters folder under the working directory. Image.FromFile
         ' throws if the mugshot is missing or not an image.
+        Dim oldMugshot As Image = tabChar_picMugshot.Image
         tabChar_picMugshot.Image = Image.FromFile("characters/" + activeCharacter.mugFile)
+        If oldMugshot IsNot Nothing Then oldMugshot.Dispose()
         tabChar.Refresh()
         updateDefaultActions()
         updateActionFields()
@@ -287,6 +289,7 @@ Partial Public Class Form1
     Private Function checkMugshot(ByVal filepath As String, showInvalidPath As Boolean) As Boolean
         Try
             Dim file = Image.FromFile("characters/" + filepath)
+            file.Dispose()
             checkMugshot = True
         Catch ex As Exception
             ' The flag chooses between showing the full failing path and a short message.
@@ -339,6 +342,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub loadNewSprite()
+        sprite.Dispose()
         sprite = Image.FromFile("characters/" + activeCharacter.actionList(activeAction).filepath)
         ' Sprites sit on the canvas bottom. With a canvas height of 300 and a sprite height of
         ' 120, the sprite top and every drawn offset start at y 180.
@@ -348,6 +352,7 @@ Partial Public Class Form1
     Private Function checkSpriteFilepath(ByVal filepath As String)
         Try
             Dim file = Image.FromFile("characters/" + filepath)
+            file.Dispose()
             checkSpriteFilepath = True
         Catch ex As Exception
             MessageBox.Show("This spritesheet does not exist or is not a valid image file:" + Environment.NewLine +
@@ -412,6 +417,7 @@ Partial Public Class Form1
 
         canvas.FillRectangle(pinkTint, displayDimensions)
         canvas.DrawLine(Pens.White, linePoint, endPoint)
+        pinkTint.Dispose()
     End Sub
 
     Private Sub editInputs()

@@ -124,6 +124,6 @@ Partial Public Class Form1
 
         End If
         ' Drawn last so the white outline sits above the black outlines.
-        canvas.DrawRectangle(Pens.White, boxX, boxY, boxWidth, boxHeight)
+        If Not checkNoBoxes() Then canvas.DrawRectangle(Pens.White, boxX, boxY, boxWidth, boxHeight)
     End Sub
 End Class

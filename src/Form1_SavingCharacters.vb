@@ -112,6 +112,7 @@ Partial Public Class Form1
                         charFilepath = xmlFilepath
                         ' The path is relative to the working directory, under a "characters"
                         ' folder.
+                        If sprite IsNot Nothing Then sprite.Dispose()
                         sprite = Image.FromFile("characters/" + activeCharacter.actionList(activeAction).filepath)
                         ' Puts the sprite's bottom edge on the canvas bottom. For example, with a
                         ' height of 150, the offset is 226 - 150 = 76.
@@ -171,6 +172,7 @@ Partial Public Class Form1
                     setAttributes(charFile, activeCharacter.actionList)
 
                     charFilepath = charpath
+                    If sprite IsNot Nothing Then sprite.Dispose()
                     sprite = Image.FromFile("characters/" + activeCharacter.actionList(activeAction).filepath)
                     canvasOffset = CANVAS_HEIGHT - activeCharacter.actionList(activeAction).height
 
