@@ -679,7 +679,7 @@ Partial Public Class Form1
 
     'Enable recording the mouse's track for the purposes of moving or resizing boxes in the edit canvas
     Private Sub dragMouseOnBox(sender As Object, e As MouseEventArgs) Handles tabBoxes_spriteBox.MouseMove
-        ' A box deleted while the button is held leaves nothing to drag.
+        ' A delete while the button is held can leave the active type with no box to drag.
         If (mouseHeld = True) And Not checkNoBoxes() Then
             Dim activeBox As Rectangle
             If (activeBoxType = 0) Then
