@@ -22,9 +22,8 @@ Partial Public Class Form1
                 ' Find searches nested controls and needs a control with that name to exist.
                 Dim currentFocus As String = Me.ActiveControl.Name
                 tabBoxes_numCycleBoxes.Focus()
-                ' Wraps to the first box after the last one in the list of the active type;
-                ' activeBoxType 0 selects hurtboxes and 1 selects hitboxes.
-                If (activeBoxType = 0 And activeBoxID = (activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count - 1)) Or (activeBoxType = 1 And activeBoxID = (activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count - 1)) Then
+                ' Wraps to the first box after the last one in the list of the active type.
+                If (activeBoxType = BoxType.Hurtbox And activeBoxID = (activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count - 1)) Or (activeBoxType = BoxType.Hitbox And activeBoxID = (activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count - 1)) Then
                     activeBoxID = 0
                 Else
                     activeBoxID = activeBoxID + 1
@@ -42,14 +41,14 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub ctrlToggleBoxType()
-        If activeBoxType = 0 Then
+        If activeBoxType = BoxType.Hurtbox Then
             tabBoxes_radHurtbox.Checked = False
             tabBoxes_radHitbox.Checked = True
-            activeBoxType = 1
+            activeBoxType = BoxType.Hitbox
         Else
             tabBoxes_radHurtbox.Checked = True
             tabBoxes_radHitbox.Checked = False
-            activeBoxType = 0
+            activeBoxType = BoxType.Hurtbox
         End If
         ' Reset because an index into one list may be out of range in the other.
         activeBoxID = 0
@@ -104,7 +103,7 @@ Partial Public Class Form1
 
         ' activeBoxID must be a valid index into the active type's list; nothing is highlighted
         ' when that list is empty.
-        If activeBoxType = 0 And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0 Then
+        If activeBoxType = BoxType.Hurtbox And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0 Then
             canvasBrush = hurtBrush
             boxX = activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).x_offset
             boxY = activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).y_offset + canvasOffset
@@ -114,7 +113,7 @@ Partial Public Class Form1
             ' box.
             canvas.FillRectangle(canvasBrush, boxX, boxY, boxWidth, boxHeight)
 
-        ElseIf activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0 Then
+        ElseIf activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0 Then
             canvasBrush = hitBrush
             boxX = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID).x_offset
             boxY = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID).y_offset + canvasOffset

@@ -22,7 +22,7 @@ Partial Public Class Form1
     ''' </summary>
     Dim hurtBrush As SolidBrush = New SolidBrush(Color.FromArgb(60, 0, 0, 255))
     Dim hitBrush As SolidBrush = New SolidBrush(Color.FromArgb(60, 255, 0, 0))
-    Dim editMode As Integer = 0
+    Dim editMode As Integer = BoxEditMode.Move
     Dim hurtTopLeft As Point = New Point
     Dim hitTopLeft As Point = New Point
     'Stores boxes for copy/paste functionality
@@ -39,7 +39,7 @@ Partial Public Class Form1
 
     Dim activeProjectile As Integer = 0
     Dim activeBoxID As Integer = 0
-    Dim activeBoxType As Integer = 0
+    Dim activeBoxType As Integer = BoxType.Hurtbox
 
     Public Sub New()
         InitializeComponent()

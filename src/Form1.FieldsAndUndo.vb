@@ -175,19 +175,19 @@ Partial Public Class Form1
 
         ' Get action ID for each section of the program
         Select Case currentEdit.tabID
-            Case 0, 1 ' Character, Action Specs
+            Case Tabs.Character, Tabs.Action ' Character, Action Specs
                 activeAction = currentEdit.actionID
                 activeFrame = 0
                 activeProjectile = 0
-                activeBoxType = 0
+                activeBoxType = BoxType.Hurtbox
                 activeBoxID = 0
-            Case 2 ' Animation Specs
+            Case Tabs.Frame ' Animation Specs
                 activeAction = currentEdit.actionID
                 activeFrame = currentEdit.frameID
                 activeProjectile = currentEdit.projectileID
-                activeBoxType = 0
+                activeBoxType = BoxType.Hurtbox
                 activeBoxID = 0
-            Case 3 ' Boxes
+            Case Tabs.CollisionBoxes ' Boxes
                 activeAction = currentEdit.actionID
                 activeFrame = currentEdit.frameID
                 activeProjectile = currentEdit.projectileID
@@ -232,15 +232,14 @@ Partial Public Class Form1
         numHurtbox = activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count
         numHitbox = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count
 
-        ' Box type 0 indexes hurtboxes and 1 indexes hitboxes. With 3 hitboxes and activeBoxID 5
-        ' the ID becomes 2, and with none it becomes 0.
-        If activeBoxType = 0 And activeBoxID > numHurtbox - 1 Then
+        ' With 3 hitboxes and activeBoxID 5 the ID becomes 2, and with none it becomes 0.
+        If activeBoxType = BoxType.Hurtbox And activeBoxID > numHurtbox - 1 Then
             If numHurtbox <= 0 Then
                 activeBoxID = 0
             Else
                 activeBoxID = numHurtbox - 1
             End If
-        ElseIf activeBoxType = 1 And activeBoxID > numHitbox - 1 Then
+        ElseIf activeBoxType = BoxType.Hitbox And activeBoxID > numHitbox - 1 Then
             If numHitbox <= 0 Then
                 activeBoxID = 0
             Else

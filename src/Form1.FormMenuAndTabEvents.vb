@@ -55,10 +55,9 @@ Partial Public Class Form1
         And Not e.Modifiers = Keys.Alt Then
             manualFocus = False
 
-            ' Tab indexes are shifted down by one, so the Character tab (index 0) becomes -1,
-            ' matches no case and leaves its keys to the focused control.
-            Select Case tabControl.SelectedIndex - 1
-                Case 0  'Character Action tab
+            ' The Character tab matches no case and leaves its keys to the focused control.
+            Select Case tabControl.SelectedIndex
+                Case Tabs.Action  'Character Action tab
                     manualFocus = Not tabAction_txtName.Focused _
                     And Not tabAction_txtFilepath.Focused
 
@@ -67,7 +66,7 @@ Partial Public Class Form1
                         e.Handled = True
                     End If
 
-                Case 1  'Frame Data tab
+                Case Tabs.Frame  'Frame Data tab
                     ' In the SFX path box, typing stays with the box; only a Shift press is
                     ' redirected.
                     manualFocus = Not tabFrame_txtSfxFilepath.Focused _
@@ -80,7 +79,7 @@ Partial Public Class Form1
                     End If
 
                 ' The Boxes tab has no text fields, so every key is redirected.
-                Case 2  '(Boxes tab)
+                Case Tabs.CollisionBoxes  '(Boxes tab)
                         pressBoxKey(e)
                         e.Handled = True
             End Select
@@ -92,15 +91,14 @@ Partial Public Class Form1
     Private Sub releaseKey(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
         Dim manualFocus As Boolean
 
-            ' These absolute indexes 1–3 match the shifted cases 0–2 in redirectKeyInput.
-            manualFocus = (tabControl.SelectedIndex = 1 _
+            manualFocus = (tabControl.SelectedIndex = Tabs.Action _
             And Not tabAction_txtName.Focused _
             And Not tabAction_txtFilepath.Focused) _
-            Or (tabControl.SelectedIndex = 2 _
+            Or (tabControl.SelectedIndex = Tabs.Frame _
             And (Not tabFrame_txtSfxFilepath.Focused _
             Or (tabFrame_txtSfxFilepath.Focused _
             And e.KeyCode = Keys.ShiftKey))) _
-            Or tabControl.SelectedIndex = 3
+            Or tabControl.SelectedIndex = Tabs.CollisionBoxes
 
             If manualFocus _
             AndAlso (e.KeyCode = Keys.Up _
@@ -122,10 +120,10 @@ Partial Public Class Form1
         And e.KeyCode = Keys.ControlKey _
         And keysPressed = 1 Then
 
-            If tabControl.SelectedIndex = 2 Then
+            If tabControl.SelectedIndex = Tabs.Frame Then
                 ctrlCycleProjectiles()
 
-            ElseIf tabControl.SelectedIndex = 3 Then
+            ElseIf tabControl.SelectedIndex = Tabs.CollisionBoxes Then
                 ctrlToggleBoxType()
             End If
         End If

@@ -369,9 +369,9 @@ Partial Public Class Form1
         ' The box type is chosen by the radio button's caption, so renaming "Hurtboxes" changes
         ' which type is selected.
         If (sender.Text = "Hurtboxes") Then
-            activeBoxType = 0
+            activeBoxType = BoxType.Hurtbox
         Else
-            activeBoxType = 1
+            activeBoxType = BoxType.Hitbox
         End If
 
         ' The index belonged to the previous box list, so it restarts at the first box of the
@@ -387,14 +387,14 @@ Partial Public Class Form1
     Private Sub inputBoxX_Offset(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numX.ValueChanged
         If (loadedFile = True) Then
             'If the active type is hurtboxes and at least one hurtbox exists in the active frame, then test for changes to all the changed collision box properties
-            If (activeBoxType = 0 And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0) Then
+            If (activeBoxType = BoxType.Hurtbox And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0) Then
                 Dim thisBox = activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID)
                 If (sender.Value <> thisBox.x_offset) Then
                     thisBox.x_offset = sender.Value
                     saveEditData()
                     updateBoxFields()
                 End If
-            ElseIf (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
+            ElseIf (activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
                 Dim thisBox = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID)
                 If (sender.Value <> thisBox.x_offset) Then
                     thisBox.x_offset = sender.Value
@@ -410,14 +410,14 @@ Partial Public Class Form1
     Private Sub inputBoxY_Offset(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numY.ValueChanged
         If (loadedFile = True) Then
             'If the active type is hurtboxes and at least one hurtbox exists in the active frame, then test for changes to all the changed collision box properties
-            If (activeBoxType = 0 And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0) Then
+            If (activeBoxType = BoxType.Hurtbox And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0) Then
                 Dim thisBox = activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID)
                 If (sender.Value <> thisBox.y_offset) Then
                     thisBox.y_offset = sender.Value
                     saveEditData()
                     updateBoxFields()
                 End If
-            ElseIf (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
+            ElseIf (activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
                 Dim thisBox = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID)
                 If (sender.Value <> thisBox.y_offset) Then
                     thisBox.y_offset = sender.Value
@@ -433,14 +433,14 @@ Partial Public Class Form1
     Private Sub inputBoxWidth(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numWidth.ValueChanged
         If (loadedFile = True) Then
             'If the active type is hurtboxes and at least one hurtbox exists in the active frame, then test for changes to all the changed collision box properties
-            If (activeBoxType = 0 And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0) Then
+            If (activeBoxType = BoxType.Hurtbox And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0) Then
                 Dim thisBox = activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID)
                 If (sender.Value <> thisBox.width) Then
                     thisBox.width = sender.Value
                     saveEditData()
                     updateBoxFields()
                 End If
-            ElseIf (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
+            ElseIf (activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
                 Dim thisBox = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID)
                 If (sender.Value <> thisBox.width) Then
                     thisBox.width = sender.Value
@@ -456,14 +456,14 @@ Partial Public Class Form1
     Private Sub inputBoxHeight(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numHeight.ValueChanged
         If (loadedFile = True) Then
             'If the active type is hurtboxes and at least one hurtbox exists in the active frame, then test for changes to all the changed collision box properties
-            If (activeBoxType = 0 And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0) Then
+            If (activeBoxType = BoxType.Hurtbox And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0) Then
                 Dim thisBox = activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID)
                 If (sender.Value <> thisBox.height) Then
                     thisBox.height = sender.Value
                     saveEditData()
                     updateBoxFields()
                 End If
-            ElseIf (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
+            ElseIf (activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
                 Dim thisBox = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID)
                 If (sender.Value <> thisBox.height) Then
                     thisBox.height = sender.Value
@@ -478,7 +478,7 @@ Partial Public Class Form1
     'When a number is input into the damage number box, save the damage value to the active box if the hitbox exists
     Private Sub inputHitDamage(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numDamage.ValueChanged
         If (loadedFile = True) Then
-            If (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
+            If (activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
                 Dim thisBox = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID)
                 If (sender.Value <> thisBox.damage) Then
                     thisBox.damage = sender.Value
@@ -491,7 +491,7 @@ Partial Public Class Form1
     'When a number is input into the hitstun number box, save the hitstun value to the active box if the hitbox exists
     Private Sub inputHitHistun(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numHitstun.ValueChanged
         If (loadedFile = True) Then
-            If (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
+            If (activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
                 Dim thisBox = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID)
                 If (sender.Value <> thisBox.hitstun) Then
                     thisBox.hitstun = sender.Value
@@ -504,7 +504,7 @@ Partial Public Class Form1
     'When a number is input into the blockstun number box, save the blockstun value to the active box if the hitbox exists
     Private Sub inputHitBlockstun(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numBlockstun.ValueChanged
         If (loadedFile = True) Then
-            If (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
+            If (activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
                 Dim thisBox = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID)
                 If (sender.Value <> thisBox.blockstun) Then
                     thisBox.blockstun = sender.Value
@@ -517,7 +517,7 @@ Partial Public Class Form1
     'When a number is input into the knockback number box, save the knockback value to the active box if the hitbox exists
     Private Sub inputHitKnockback(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numKnockback.ValueChanged
         If (loadedFile = True) Then
-            If (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
+            If (activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
                 Dim thisBox = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID)
                 If (sender.Value <> thisBox.knockback) Then
                     thisBox.knockback = sender.Value
@@ -530,7 +530,7 @@ Partial Public Class Form1
     'When a number is input into the dizzystun number box, save the dizzystun value to the active box if the hitbox exists
     Private Sub inputHitDizzyStun(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numDizzyStun.ValueChanged
         If (loadedFile = True) Then
-            If (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
+            If (activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
                 Dim thisBox = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID)
                 If (sender.Value <> thisBox.dizzyStun) Then
                     thisBox.dizzyStun = sender.Value
@@ -542,7 +542,7 @@ Partial Public Class Form1
 
     'When a checkbox is clicked, save the state of that checkbox to highBlock
     Private Sub checkHighBlock(sender As CheckBox, e As EventArgs) Handles tabBoxes_chkHighBlock.Click
-        If (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
+        If (activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
             ' Convert.ToInt32 stores the checkbox state as 1 or 0, and each click saves an edit.
             activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID).highBlock = Convert.ToInt32(sender.Checked)
             saveEditData()
@@ -551,7 +551,7 @@ Partial Public Class Form1
 
     'When a checkbox is clicked, save the state of that checkbox to lowBlock
     Private Sub checkLowBlock(sender As CheckBox, e As EventArgs) Handles tabBoxes_chkLowBlock.Click
-        If (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
+        If (activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
             activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID).lowBlock = Convert.ToInt32(sender.Checked)
             saveEditData()
         End If
@@ -560,7 +560,7 @@ Partial Public Class Form1
     'When a different item is selected from the dropdown, save the array position to the hitbox's 'Effect' value. //
     'The effect list itself may be changed later
     Private Sub selectHitEffect(sender As ComboBox, e As EventArgs) Handles tabBoxes_cmbEffect.DropDownClosed
-        If (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
+        If (activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
             ' The stored effect is the list position, so reordering the effect list changes the
             ' meaning of saved files.
             activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID).effect = sender.SelectedIndex
@@ -664,15 +664,15 @@ Partial Public Class Form1
         Select Case editMode
             ' MouseDown only starts tracking for move and resize; the box itself changes in the
             ' MouseMove handler.
-            Case 0, 1   'Start mouse tracking for moving/resizing
+            Case BoxEditMode.Move, BoxEditMode.Resize   'Start mouse tracking for moving/resizing
                 mouseHeld = True
                 lastMousePoint = thisPos
                 ' Moving focus off the input controls keeps the box-cycling control's Focused
                 ' check false while the drag refreshes the fields.
                 tabBoxes_pnlBoxProperties.Focus()
-            Case 2      'Create new hurtbox
+            Case BoxEditMode.AddHurt      'Create new hurtbox
                 createHurtbox(thisPos)
-            Case 3      'Create new hitbox
+            Case BoxEditMode.AddHit      'Create new hitbox
                 createHitbox(thisPos)
         End Select
     End Sub
@@ -682,7 +682,7 @@ Partial Public Class Form1
         ' A delete while the button is held can leave the active type with no box to drag.
         If (mouseHeld = True) And Not checkNoBoxes() Then
             Dim activeBox As Rectangle
-            If (activeBoxType = 0) Then
+            If (activeBoxType = BoxType.Hurtbox) Then
                 ' The box's current bounds are passed to dragBox and scaleBox as a Rectangle.
                 activeBox = New Rectangle(activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).x_offset, activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).y_offset, activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).width, activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).height)
             Else
@@ -691,9 +691,9 @@ Partial Public Class Form1
             Dim canvasRect As New Rectangle(0, -1 * canvasOffset, CANVAS_WIDTH, CANVAS_HEIGHT)
 
             ' Any other mode leaves the box unchanged during a drag.
-            If (editMode = 0) Then
+            If (editMode = BoxEditMode.Move) Then
                 dragBox(e, activeBox, canvasRect)                'For move mode
-            ElseIf (editMode = 1) Then
+            ElseIf (editMode = BoxEditMode.Resize) Then
                 scaleBox(e, activeBox, canvasRect)               'For scale mode
             End If
 
@@ -782,7 +782,7 @@ Partial Public Class Form1
         activeAction = 0
         activeFrame = 0
 
-        activeBoxType = 0
+        activeBoxType = BoxType.Hurtbox
         activeBoxID = 0
         activeProjectile = 0
 

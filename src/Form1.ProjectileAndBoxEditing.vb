@@ -176,7 +176,7 @@ Partial Public Class Form1
 
             ' Write the data from the hurtbox/hitbox in the appropriate area.
             ' For simplicity, we're fetching the value only once per call instead of multiple times.
-            If activeBoxType = 0 Then
+            If activeBoxType = BoxType.Hurtbox Then
 
                 Dim activeBox As Hurtbox = activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID)
                 ' Which hitbox are we currently working with?
@@ -245,7 +245,7 @@ Partial Public Class Form1
     Private Sub updateBoxNumBoundaries()
         ' This updates the current bounds of the boxes.
         Dim activeBox
-        If activeBoxType = 0 Then
+        If activeBoxType = BoxType.Hurtbox Then
             activeBox = CType(activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID), Hurtbox)
         Else
             activeBox = CType(activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID), Hitbox)
@@ -266,7 +266,7 @@ Partial Public Class Form1
 
     Private Function checkNoBoxes() As Boolean
         ' IF we're a hurtbox AND have no hurtboxes, OR if we're getting a hitbox and have no hitboxes.
-        If (activeBoxType = 0 And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count <= 0) Or (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count <= 0) Then
+        If (activeBoxType = BoxType.Hurtbox And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count <= 0) Or (activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count <= 0) Then
             Return True
         End If
         Return False
@@ -289,7 +289,7 @@ Partial Public Class Form1
         tabBoxes_btnResizeBox.Enabled = False
         tabBoxes_btnDeleteBox.Enabled = False
         ' Set the structure's mode to adding a hurtbox or a hitbox.
-        If activeBoxType = 0 Then
+        If activeBoxType = BoxType.Hurtbox Then
             enableAddHurtMode()
         Else
             enableAddHitMode()
@@ -335,9 +335,9 @@ Partial Public Class Form1
         ' Clearing both pending corners abandons any half-finished add when leaving add mode.
         hurtTopLeft = New System.Drawing.Point()
         hitTopLeft = New System.Drawing.Point()
-        ' editMode is still the previous mode here, because it is only set to 0 at the end; mouse
+        ' editMode is still the previous mode here, because it is only set to Move at the end; mouse
         ' drag state is cleared only when coming from another mode.
-        If editMode <> 0 Then
+        If editMode <> BoxEditMode.Move Then
             mouseHeld = False
             lastMousePoint = New Drawing.Point
         End If
@@ -346,7 +346,7 @@ Partial Public Class Form1
         tabBoxes_btnMoveBox.Checked = True
         tabBoxes_spriteBox.Cursor = Cursors.NoMove2D
         tabBoxes_lblControlTip.Text = "Move Mode: Click and drag the box using the mouse, or move it with the arrow keys."
-        editMode = 0
+        editMode = BoxEditMode.Move
     End Sub
 
 #End Region
@@ -361,7 +361,7 @@ Partial Public Class Form1
         tabBoxes_btnResizeBox.Checked = True
         tabBoxes_spriteBox.Cursor = Cursors.SizeAll
         tabBoxes_lblControlTip.Text = "Resize Mode: Scale the box through click and drag, or resize it with the arrow keys."
-        editMode = 1
+        editMode = BoxEditMode.Resize
     End Sub
 
 #End Region
@@ -380,7 +380,7 @@ Partial Public Class Form1
         tabBoxes_btnNewHurt.Checked = True
         tabBoxes_spriteBox.Cursor = Cursors.Cross
         tabBoxes_lblControlTip.Text = "Add Hurtbox: Click on the top-left and bottom-right corners of the new hurtbox."
-        editMode = 2
+        editMode = BoxEditMode.AddHurt
     End Sub
 
 #End Region
@@ -395,7 +395,7 @@ Partial Public Class Form1
         tabBoxes_btnNewHit.Checked = True
         tabBoxes_spriteBox.Cursor = Cursors.Cross
         tabBoxes_lblControlTip.Text = "Add Hitbox: Click on the top-left and bottom-right corners of the new hitbox."
-        editMode = 3
+        editMode = BoxEditMode.AddHit
     End Sub
 
 #End Region
@@ -405,7 +405,7 @@ Partial Public Class Form1
     Private Sub dragBox(ByVal e As MouseEventArgs, ByVal boxDimensions As Rectangle, ByVal boxBoundaries As Rectangle)
         ' Manipulates the "active" box on the sprite editor. (Our active box is determined by selecting active from the radio boxes)
         Dim newPoint As Point = dragObject(e, boxDimensions, boxBoundaries)
-        If activeBoxType = 0 Then
+        If activeBoxType = BoxType.Hurtbox Then
             activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).x_offset = newPoint.X
             activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).y_offset = newPoint.Y
         Else
@@ -432,7 +432,7 @@ Partial Public Class Form1
         If boxDimensions.Height + yDiff < 1 Then
             yDiff = 0
         End If
-        If activeBoxType = 0 Then
+        If activeBoxType = BoxType.Hurtbox Then
             activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).width += xDiff
             activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).height += yDiff
         Else
@@ -526,7 +526,7 @@ Partial Public Class Form1
             ' same coordinates as existing boxes.
             newHurt.y_offset -= canvasOffset
             activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Add(newHurt)
-            activeBoxType = 0
+            activeBoxType = BoxType.Hurtbox
             tabBoxes_radHurtbox.Checked = True
             tabBoxes_radHitbox.Checked = False
             tabBoxes_numCycleBoxes.Maximum = activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count
@@ -568,7 +568,7 @@ Partial Public Class Form1
             End If
             newHit.y_offset -= canvasOffset
             activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Add(newHit)
-            activeBoxType = 1
+            activeBoxType = BoxType.Hitbox
             tabBoxes_radHitbox.Checked = True
             tabBoxes_radHurtbox.Checked = False
             tabBoxes_numCycleBoxes.Maximum = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count
@@ -590,7 +590,7 @@ Partial Public Class Form1
     Private Sub deleteBox()
         Dim result As DialogResult = MessageBox.Show("Delete the selected box?", "Delete Box", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If result = Windows.Forms.DialogResult.Yes Then
-            If activeBoxType = 0 Then
+            If activeBoxType = BoxType.Hurtbox Then
                 activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.RemoveAt(activeBoxID)
             Else
                 activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.RemoveAt(activeBoxID)
@@ -612,12 +612,12 @@ Partial Public Class Form1
         ' Shortcuts run first and may change the box type or mode before the arrow handling below.
         callBoxShortcuts(e)
         Dim x As Integer, y As Integer, width As Integer, height As Integer
-        If activeBoxType = 0 And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0 Then
+        If activeBoxType = BoxType.Hurtbox And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0 Then
             x = activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).x_offset
             y = activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).y_offset
             width = activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).width
             height = activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).height
-        ElseIf activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0 Then
+        ElseIf activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0 Then
             x = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID).x_offset
             y = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID).y_offset
             width = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID).width
@@ -626,21 +626,21 @@ Partial Public Class Form1
 
         ' Coordinates stay 0 when the current type has no boxes, so the same condition is checked
         ' again before anything is written back.
-        If ((activeBoxType = 0 And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0) Or (activeBoxType = 1 And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0)) And _
+        If ((activeBoxType = BoxType.Hurtbox And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count > 0) Or (activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0)) And _
             (e.KeyCode = Keys.Up Or e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Or e.KeyCode = Keys.Right) Then
             Dim result As List(Of Integer)
-            If editMode = 0 Then
+            If editMode = BoxEditMode.Move Then
                 result = moveBox(e, x, y, width, height)
                 x = result.ElementAt(0)
                 y = result.ElementAt(1)
-            ElseIf editMode = 1 Then
+            ElseIf editMode = BoxEditMode.Resize Then
                 result = resizeBox(e, x, y, width, height)
                 width = result.ElementAt(0)
                 height = result.ElementAt(1)
             End If
             ' All four fields are written back; the two that the current mode did not change keep
             ' their old values. In either add mode, nothing changes.
-            If activeBoxType = 0 Then
+            If activeBoxType = BoxType.Hurtbox Then
                 activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).x_offset = x
                 activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).y_offset = y
                 activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID).width = width

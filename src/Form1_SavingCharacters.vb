@@ -36,13 +36,13 @@ Partial Public Class Form1
             ' These cases must match the tab order in tabControl. Nothing is updated before a file
             ' is loaded.
             Select Case tabControl.SelectedIndex
-                Case 0
+                Case Tabs.Character
                     updateCharFields()
-                Case 1
+                Case Tabs.Action
                     updateActionFields()
-                Case 2
+                Case Tabs.Frame
                     updateFrameFields()
-                Case 3
+                Case Tabs.CollisionBoxes
                     updateBoxFields()
             End Select
         End If
@@ -127,7 +127,7 @@ Partial Public Class Form1
                         menuAction.Enabled = True
                         tabControl.Visible = True
 
-                        tabControl.SelectedIndex = 0
+                        tabControl.SelectedIndex = Tabs.Character
                         ' The first snapshot is taken after the new data is in place. The unsaved
                         ' flag is reset after it, so a freshly loaded file starts out unedited.
                         saveEditData()
@@ -185,7 +185,7 @@ Partial Public Class Form1
                     menuAction.Enabled = True
                     tabControl.Visible = True
 
-                    tabControl.SelectedIndex = 0
+                    tabControl.SelectedIndex = Tabs.Character
                     saveEditData()
                     unsavedData = False
 
