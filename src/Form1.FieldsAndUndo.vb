@@ -170,7 +170,6 @@ Partial Public Class Form1
     Private Sub getDataFromPastEdit(ByVal currentEdit As EditSlot, ByVal pastEdit As EditSlot)
         ' An undo or redo ends a run of changes to one number box.
         lastControlName = ""
-        activeCharacter = Nothing
         activeCharacter = pastEdit.charData.Clone()
 
         ' Get action ID for each section of the program

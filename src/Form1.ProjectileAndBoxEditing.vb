@@ -6,11 +6,10 @@ Partial Public Class Form1
     Private Function loadProjectileXML(ByVal xmlPath As String) As Projectile
 
         Dim newProjectile As New Projectile
-        Dim XMLDoc As New XDocument
 
         ' Paths are relative to a characters folder under the working directory. Only the part
         ' below that folder is stored in filepath.
-        XMLDoc = XDocument.Load("characters/" & xmlPath)
+        Dim XMLDoc As XDocument = XDocument.Load("characters/" & xmlPath)
         newProjectile.filepath = xmlPath
         ' These are attributes on the projectile element under sidewalk_champion.
         newProjectile.spritesheet = XMLDoc.<sidewalk_champion>.<projectile>.@spritesheet
@@ -34,7 +33,6 @@ Partial Public Class Form1
         selectBox.Y = 0
 
         ' Paint all the projectiles
-        Dim unit As GraphicsUnit = GraphicsUnit.Pixel
         Dim runs As Integer = 0
         For Each currentProjectile As Projectile In (activeCharacter.actionList(activeAction).frames(activeFrame).projectiles)
             ' The active projectile is skipped here and drawn after the loop, so it always lands
@@ -46,7 +44,7 @@ Partial Public Class Form1
                 placementBox = New Rectangle(currentProjectile.x_offset, canvasOffset + currentProjectile.y_offset, currentProjectile.width, currentProjectile.height)
                 selectBox.Width = currentProjectile.width
                 selectBox.Height = currentProjectile.height
-                canvas.DrawImage(projectileImage, placementBox, selectBox, unit)
+                canvas.DrawImage(projectileImage, placementBox, selectBox, GraphicsUnit.Pixel)
                 projectileImage.Dispose()
                 canvas.DrawRectangle(Pens.Black, placementBox)
             End If
@@ -60,7 +58,7 @@ Partial Public Class Form1
             placementBox = New Rectangle(activeProjectileRef.x_offset, canvasOffset + activeProjectileRef.y_offset, activeProjectileRef.width, activeProjectileRef.height)
             selectBox.Width = activeProjectileRef.width
             selectBox.Height = activeProjectileRef.height
-            canvas.DrawImage(projectileImage, placementBox, selectBox, unit)
+            canvas.DrawImage(projectileImage, placementBox, selectBox, GraphicsUnit.Pixel)
             projectileImage.Dispose()
             canvas.DrawRectangle(Pens.Red, placementBox)
         End If
@@ -244,11 +242,11 @@ Partial Public Class Form1
 
     Private Sub updateBoxNumBoundaries()
         ' This updates the current bounds of the boxes.
-        Dim activeBox
+        Dim activeBox As CollisionBox
         If activeBoxType = BoxType.Hurtbox Then
-            activeBox = CType(activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID), Hurtbox)
+            activeBox = activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes(activeBoxID)
         Else
-            activeBox = CType(activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID), Hitbox)
+            activeBox = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID)
         End If
         ' Bounds keep the box inside the canvas, e.g. with a canvas 200 wide and a box 30 wide, X
         ' can go no higher than 170. The bottom limit uses the action's height, not CANVAS_HEIGHT.

@@ -21,12 +21,11 @@ Partial Public Class Form1
         Dim sourceX As Integer = activeCharacter.actionList(activeAction).width * frame
         Dim destRect As New Rectangle(0, canvasOffset, activeCharacter.actionList(activeAction).width, activeCharacter.actionList(activeAction).height)
         sourceRect = New Rectangle(sourceX, 0, activeCharacter.actionList(activeAction).width, activeCharacter.actionList(activeAction).height)
-        Dim units As GraphicsUnit = GraphicsUnit.Pixel
 
         canvas.FillRectangle(Brushes.Lime, 0, canvasOffset, activeCharacter.actionList(activeAction).width, activeCharacter.actionList(activeAction).height)
         ' The destination is the frame's own size, so the copy is unscaled and drawn at
         ' canvasOffset. The lime fill behind it shows the frame's bounds.
-        canvas.DrawImage(sprite, destRect, sourceRect, units)
+        canvas.DrawImage(sprite, destRect, sourceRect, GraphicsUnit.Pixel)
     End Sub
 #End Region
 
@@ -92,8 +91,7 @@ Partial Public Class Form1
             Dim xmlFilepath As String = fileDialog.FileName
 
             If tryXML(xmlFilepath, VERIFY_CHAR_CODE) = True Then
-                Dim charFile As New XDocument
-                charFile = XDocument.Load(xmlFilepath)
+                Dim charFile As XDocument = XDocument.Load(xmlFilepath)
 
                 ' This first parse goes into the scratch list and into a copy of the open
                 ' character. The action list in use is only cleared and refilled after the file has
@@ -160,8 +158,7 @@ Partial Public Class Form1
         End If
 
         If tryXML(charpath, VERIFY_CHAR_CODE) = True Then
-            Dim charFile As New XDocument
-            charFile = XDocument.Load(charpath)
+            Dim charFile As XDocument = XDocument.Load(charpath)
 
             Dim openCharacter As Character = activeCharacter
             activeCharacter = openCharacter.Clone()
@@ -204,7 +201,7 @@ Partial Public Class Form1
     End Sub
 
     Private Function tryXML(filepath As String, verifyCode As String) As Boolean
-        Dim charFile As New XDocument
+        Dim charFile As XDocument
 
         Try
             charFile = XDocument.Load(filepath)

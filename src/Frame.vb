@@ -31,8 +31,6 @@ Public Class Frame
             .move_y = move_y
             .sfxFilepath = sfxFilepath
         End With
-        ' Hurtbox.Clone returns Object, so this Add relies on implicit narrowing and compiles only
-        ' while Option Strict is Off here.
         For Each hurt As Hurtbox In hurtboxes
             newFrame.hurtboxes.Add(hurt.Clone())
         Next

@@ -1,9 +1,6 @@
 Public Class Hurtbox : Inherits CollisionBox
 
-    ''' <summary>
-    ''' Returns Object, so callers need a cast to Hurtbox.
-    ''' </summary>
-    Public Function Clone() As Object
+    Public Function Clone() As Hurtbox
         Dim newHurtbox As New Hurtbox()
         newHurtbox.x_offset = x_offset
         newHurtbox.y_offset = y_offset

@@ -31,8 +31,7 @@ Public Class LoadedProjectile
         exactX_Offset = x_offset
         exactY_Offset = y_offset
 
-        Dim projectileFile As New XDocument
-        projectileFile = XDocument.Load("characters/" & filepath)
+        Dim projectileFile As XDocument = XDocument.Load("characters/" & filepath)
 
         firstLoopFrameID = projectileFile.<sidewalk_champion>.<projectile>.@first_loop_frame
         firstCollisionFrameID = projectileFile.<sidewalk_champion>.<projectile>.@first_collision_frame
