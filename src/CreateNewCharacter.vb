@@ -288,8 +288,8 @@ Public Class CreateNewCharacter
             ' The path is relative to the working directory's characters folder, the same base
             ' used for ImageLocation. FromFile throws on a missing file or unreadable image, and
             ' any such exception counts as invalid.
-            Dim foo = Image.FromFile("characters/" + filepath)
-            foo.Dispose()
+            Dim mugshot = Image.FromFile("characters/" + filepath)
+            mugshot.Dispose()
             Return True
         Catch ex As Exception
             MessageBox.Show("The character's mugshot doesn't exist or is not a valid image file:" + Environment.NewLine + Environment.NewLine + "characters/" + filepath,

@@ -185,8 +185,8 @@ picPunchHard.MouseUp, picPunchLight.MouseUp, picPunchMedium.MouseUp
 
         ' The steps go into a new list, so adding or removing steps leaves the action's own list
         ' untouched until OK.
-        For Each step1 As InputStep In currentAction.inputList
-            inputList.Add(step1)
+        For Each inputStep As InputStep In currentAction.inputList
+            inputList.Add(inputStep)
         Next
 
         If Not checkNoInputSteps() Then

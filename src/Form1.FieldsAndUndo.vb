@@ -64,7 +64,7 @@ Partial Public Class Form1
                 .WriteAttributeString("damage", currentHitbox.damage)
                 .WriteAttributeString("hitstun", currentHitbox.hitstun)
                 .WriteAttributeString("blockstun", currentHitbox.blockstun)
-                .WriteAttributeString("knockback", currentHitbox.knockBack)
+                .WriteAttributeString("knockback", currentHitbox.knockback)
                 .WriteAttributeString("dizzy_stun", currentHitbox.dizzyStun)
                 .WriteAttributeString("effect", currentHitbox.effect)
                 .WriteAttributeString("high_block", currentHitbox.highBlock)

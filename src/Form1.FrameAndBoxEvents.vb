@@ -489,7 +489,7 @@ Partial Public Class Form1
     End Sub
 
     'When a number is input into the hitstun number box, save the hitstun value to the active box if the hitbox exists
-    Private Sub inputHitHistun(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numHitstun.ValueChanged
+    Private Sub inputHitHitstun(sender As NumericUpDown, e As EventArgs) Handles tabBoxes_numHitstun.ValueChanged
         If (loadedFile = True) Then
             If (activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count > 0) Then
                 Dim thisBox = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID)

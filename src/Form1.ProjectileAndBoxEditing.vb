@@ -33,11 +33,11 @@ Partial Public Class Form1
         selectBox.Y = 0
 
         ' Paint all the projectiles
-        Dim runs As Integer = 0
+        Dim projectileIndex As Integer = 0
         For Each currentProjectile As Projectile In (activeCharacter.actionList(activeAction).frames(activeFrame).projectiles)
             ' The active projectile is skipped here and drawn after the loop, so it always lands
             ' on top with a red outline instead of black.
-            If runs <> activeProjectile Then
+            If projectileIndex <> activeProjectile Then
                 Dim projectileImage As System.Drawing.Image = System.Drawing.Image.FromFile("characters/" & currentProjectile.spritesheet)
                 ' Stored offsets are shifted down by canvasOffset on screen, e.g. a y_offset of
                 ' -10 with a canvasOffset of 50 is drawn at y 40.
@@ -48,7 +48,7 @@ Partial Public Class Form1
                 projectileImage.Dispose()
                 canvas.DrawRectangle(Pens.Black, placementBox)
             End If
-            runs += 1
+            projectileIndex += 1
         Next
 
         'Paint the active projectile
@@ -112,18 +112,18 @@ Partial Public Class Form1
 
     Private Sub moveProjectileOnArrowKeys(ByVal e As KeyEventArgs)
         ' Move the projectiles around with arrows
-        Dim healthbox As New Rectangle(activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).x_offset,
+        Dim projectileBox As New Rectangle(activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).x_offset,
                                        activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).y_offset,
                                        activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).width,
                                        activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).height)
         ' Every check uses the position from before this key, and a move is one pixel, so the
         ' projectile stays inside the canvas.
-        If e.KeyCode = Keys.Left And healthbox.X > 0 Then activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).x_offset -= 1
-        If e.KeyCode = Keys.Right And healthbox.X + healthbox.Width < CANVAS_WIDTH Then activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).x_offset += 1
+        If e.KeyCode = Keys.Left And projectileBox.X > 0 Then activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).x_offset -= 1
+        If e.KeyCode = Keys.Right And projectileBox.X + projectileBox.Width < CANVAS_WIDTH Then activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).x_offset += 1
         ' The top limit is -canvasOffset, the drawn top edge; the bottom limit is the action's
         ' height, as for the boxes.
-        If e.KeyCode = Keys.Up And healthbox.Y > -1 * canvasOffset Then activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).y_offset -= 1
-        If e.KeyCode = Keys.Down And healthbox.Y + healthbox.Height < activeCharacter.actionList(activeAction).height Then activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).y_offset += 1
+        If e.KeyCode = Keys.Up And projectileBox.Y > -1 * canvasOffset Then activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).y_offset -= 1
+        If e.KeyCode = Keys.Down And projectileBox.Y + projectileBox.Height < activeCharacter.actionList(activeAction).height Then activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).y_offset += 1
     End Sub
 
 #End Region

@@ -216,17 +216,17 @@ Public Class PreviewAnimation
     End Sub
 
     Private Sub drawCollisionBoxes(ByRef canvas As Graphics)
-        For Each temp_hurtbox In animAction.frames(currentFrameID).hurtboxes
+        For Each hurtbox In animAction.frames(currentFrameID).hurtboxes
             ' Doubling turns game units into screen pixels. For example, characterX 10 and
             ' x_offset 5 give 30.
-            Dim collisionArea As Rectangle = New Rectangle(characterX * 2 + (temp_hurtbox.x_offset * 2), characterY * 2 + (temp_hurtbox.y_offset * 2), temp_hurtbox.width * 2, temp_hurtbox.height * 2)
+            Dim collisionArea As Rectangle = New Rectangle(characterX * 2 + (hurtbox.x_offset * 2), characterY * 2 + (hurtbox.y_offset * 2), hurtbox.width * 2, hurtbox.height * 2)
 
             canvas.FillRectangle(hurtBrush, collisionArea)
             canvas.DrawRectangle(Pens.Black, collisionArea)
         Next
 
-        For Each temp_hitbox In animAction.frames(currentFrameID).hitboxes
-            Dim collisionArea As Rectangle = New Rectangle(characterX * 2 + (temp_hitbox.x_offset * 2), characterY * 2 + (temp_hitbox.y_offset * 2), temp_hitbox.width * 2, temp_hitbox.height * 2)
+        For Each hitbox In animAction.frames(currentFrameID).hitboxes
+            Dim collisionArea As Rectangle = New Rectangle(characterX * 2 + (hitbox.x_offset * 2), characterY * 2 + (hitbox.y_offset * 2), hitbox.width * 2, hitbox.height * 2)
             canvas.FillRectangle(hitBrush, collisionArea)
             canvas.DrawRectangle(Pens.Black, collisionArea)
         Next
