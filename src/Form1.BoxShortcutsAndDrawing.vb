@@ -1,8 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    'Canvas brushes 
-
     'Keyboard shortcuts for the collision box canvas
     Private Sub callBoxShortcuts(e As KeyEventArgs)
         ' Move, resize, delete and cycle need an existing box, but the add shortcuts below still

@@ -3,39 +3,6 @@ Imports System.Xml
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Global values
-    ''' </summary>
-    ''' 
-    'Filepath of the currently selected character
-    'Whether or not a new character file has been loaded for editing
-    'Settings for XML-writing
-    'Stack of edits that were previous to the edit currently in this editor
-    'Stack of edits that succeeded the undo'd edits
-    'Whether or not the loaded data has unsaved edits
-
-    'Character object as defined by the XML files
-    'Dictionary containing the default list of action names
-
-
-    'The default width and height of the canvas (based on the deafult screen size for snes)
-    'Height for the 'ground' of the canvas
-
-    'Value that tells which mode of mouse-input function to execute when clicking in the sprite canvas. 
-    'Zero = move box; 1 = scale box; 2 = create new hurtbox; 3 = create new hitbox
-
-    'Copy list for collision boxes
-    'Source animation for the copied collision boxes
-
-
-    'Boolean that tracks whether the mouse is being held down for the purpose of moving/scaling a box
-    'The mouse's location any time the mouse is clicked
-
-    'ID's of the active action/frame (in the animation) selected by the user
-    'ID of the active projectile selected by the user (may be unnecessary)
-    'ID of the active collision box id, type (0 = hurt, 1 = hit), and element selected by the user
-
-
 #Region "Frame Edits"
     ''' <summary>
     ''' These subs are limited to the "Frame Data Editing" tab

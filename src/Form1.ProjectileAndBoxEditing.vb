@@ -1,8 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region "loadProjectileXML"
-
     Private Function loadProjectileXML(ByVal xmlPath As String) As Projectile
 
         Dim newProjectile As New Projectile
@@ -19,12 +17,8 @@ Partial Public Class Form1
         Return newProjectile
     End Function
 
-#End Region
-
-#Region "updateProjectileSprites"
-
     Private Sub updateProjectileSprites(ByVal canvas As Graphics)
-        ' This paints the projectiles for a given frame. The logic to paint the hitboxes/hurtboxes is in tabBoxes_spriteBox_Paint
+        ' This paints the projectiles for a given frame. The logic to paint the hitboxes/hurtboxes is in updateBoxSprites
         Dim placementBox As Rectangle ' Where the box will be located on the frame
         ' The source rectangle stays at (0,0), so only the top-left width by height region of the
         ' spritesheet is drawn.
@@ -65,10 +59,6 @@ Partial Public Class Form1
 
     End Sub
 
-#End Region
-
-#Region "pressKeyFrame"
-
     Private Sub pressKeyFrame(e As KeyEventArgs)
         ' For the frame tab
         ' Shift: Cycle Frames
@@ -82,10 +72,6 @@ Partial Public Class Form1
         ' Called after every key, even one that changed nothing.
         updateFrameFields()
     End Sub
-
-#End Region
-
-#Region "shiftCycleFrame"
 
     Private Sub shiftCycleFrame()
         ' Focus is moved away while the frame changes and then given back to the control that had
@@ -106,10 +92,6 @@ Partial Public Class Form1
         Me.Controls.Find(controlName, True)(0).Focus()
     End Sub
 
-#End Region
-
-#Region "moveProjectileOnArrowKeys"
-
     Private Sub moveProjectileOnArrowKeys(ByVal e As KeyEventArgs)
         ' Move the projectiles around with arrows
         Dim projectileBox As New Rectangle(activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).x_offset,
@@ -126,10 +108,6 @@ Partial Public Class Form1
         If e.KeyCode = Keys.Down And projectileBox.Y + projectileBox.Height < activeCharacter.actionList(activeAction).height Then activeCharacter.actionList(activeAction).frames(activeFrame).projectiles(activeProjectile).y_offset += 1
     End Sub
 
-#End Region
-
-#Region "ctrlCycleProjectiles"
-
     Private Sub ctrlCycleProjectiles()
         ' Wraps from the last projectile back to 0.
         If activeProjectile = activeCharacter.actionList(activeAction).frames(activeFrame).projectiles.Count - 1 Then
@@ -140,12 +118,8 @@ Partial Public Class Form1
         updateFrameFields()
     End Sub
 
-#End Region
-
-#Region "updateBoxFields"
-
     Private Sub updateBoxFields()
-        ' This subroutine updates all the boxes fields to display the hurtbox/hitbox data. The rest of the logic is in form1_spritebox_paint
+        ' This subroutine updates all the boxes fields to display the hurtbox/hitbox data. The rest of the logic is in updateBoxSprites
         ' activeBoxID stores which hitbox or hurtbox we are currently working with.
 
         ' If we have no boxes present, disable them
@@ -236,10 +210,6 @@ Partial Public Class Form1
         tabBoxes_spriteBox.Invalidate()
     End Sub
 
-#End Region
-
-#Region "updateBoxNumBoundaries"
-
     Private Sub updateBoxNumBoundaries()
         ' This updates the current bounds of the boxes.
         Dim activeBox As CollisionBox
@@ -258,10 +228,6 @@ Partial Public Class Form1
         tabBoxes_numHeight.Maximum = activeCharacter.actionList(activeAction).height - activeBox.y_offset
     End Sub
 
-#End Region
-
-#Region "checkNoBoxes"
-
     Private Function checkNoBoxes() As Boolean
         ' IF we're a hurtbox AND have no hurtboxes, OR if we're getting a hitbox and have no hitboxes.
         If (activeBoxType = BoxType.Hurtbox And activeCharacter.actionList(activeAction).frames(activeFrame).hurtboxes.Count <= 0) Or (activeBoxType = BoxType.Hitbox And activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes.Count <= 0) Then
@@ -269,10 +235,6 @@ Partial Public Class Form1
         End If
         Return False
     End Function
-
-#End Region
-
-#Region "disableBoxFields"
 
     Private Sub disableBoxFields()
         ' Two-part: first, clear (disable) the boxes and return them to blank values, then disable the buttons.
@@ -314,20 +276,12 @@ Partial Public Class Form1
         tabBoxes_numKnockback.Value = 0
     End Sub
 
-#End Region
-
-#Region "disableBoxButtons"
-
     Private Sub disableBoxButtons()
         For Each item In tabBoxes_toolBoxEdit.Items
             ' Unchecks every mode button, so the caller then checks just one.
             If TypeOf (item) Is ToolStripButton Then item.Checked = False
         Next
     End Sub
-
-#End Region
-
-#Region "enableMoveMode"
 
     Private Sub enableMoveMode()
         ' Clearing both pending corners abandons any half-finished add when leaving add mode.
@@ -347,10 +301,6 @@ Partial Public Class Form1
         editMode = BoxEditMode.Move
     End Sub
 
-#End Region
-
-#Region "enableResizeMode"
-
     Private Sub enableResizeMode()
         hurtTopLeft = New System.Drawing.Point()
         hitTopLeft = New System.Drawing.Point()
@@ -361,10 +311,6 @@ Partial Public Class Form1
         tabBoxes_lblControlTip.Text = "Resize Mode: Scale the box through click and drag, or resize it with the arrow keys."
         editMode = BoxEditMode.Resize
     End Sub
-
-#End Region
-
-#Region "enableAddHurtMode"
 
     Private Sub enableAddHurtMode()
         ' Standard structure for this stuff:
@@ -381,10 +327,6 @@ Partial Public Class Form1
         editMode = BoxEditMode.AddHurt
     End Sub
 
-#End Region
-
-#Region "enableAddHitMode"
-
     Private Sub enableAddHitMode()
         ' Only the hurtbox's pending corner is cleared; a hitbox corner already placed is kept.
         hurtTopLeft = New System.Drawing.Point()
@@ -395,10 +337,6 @@ Partial Public Class Form1
         tabBoxes_lblControlTip.Text = "Add Hitbox: Click on the top-left and bottom-right corners of the new hitbox."
         editMode = BoxEditMode.AddHit
     End Sub
-
-#End Region
-
-#Region "dragBox"
 
     Private Sub dragBox(ByVal e As MouseEventArgs, ByVal boxDimensions As Rectangle, ByVal boxBoundaries As Rectangle)
         ' Manipulates the "active" box on the sprite editor. (Our active box is determined by selecting active from the radio boxes)
@@ -411,10 +349,6 @@ Partial Public Class Form1
             activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID).y_offset = newPoint.Y
         End If
     End Sub
-
-#End Region
-
-#Region "scaleBox"
 
     Private Sub scaleBox(ByVal e As MouseEventArgs, ByVal boxDimensions As Rectangle, ByVal boxBoundaries As Rectangle)
         ' Manipulates the "active" box on the sprite editor. (our active sprite is determined by buttons in the box edit mode)
@@ -438,10 +372,6 @@ Partial Public Class Form1
             activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID).height += yDiff
         End If
     End Sub
-
-#End Region
-
-#Region "moveBox"
 
     Private Function moveBox(ByVal e As KeyEventArgs, _
                                     ByVal x As Integer, ByVal y As Integer, ByVal width As Integer, ByVal height As Integer) As List(Of Integer)
@@ -467,10 +397,6 @@ Partial Public Class Form1
         Return output
     End Function
 
-#End Region
-
-#Region "resizeBox"
-
     Private Function resizeBox(ByVal e As KeyEventArgs, _
                                       ByVal x As Integer, ByVal y As Integer, ByVal width As Integer, ByVal height As Integer) As List(Of Integer)
         ' This just resizes the box
@@ -491,10 +417,6 @@ Partial Public Class Form1
         output.Add(height)
         Return output
     End Function
-
-#End Region
-
-#Region "createHurtbox"
 
     Private Sub createHurtbox(ByVal newPoint As System.Drawing.Point)
         ' An empty Point (0,0) means no first corner has been placed yet, so a first click exactly
@@ -540,10 +462,6 @@ Partial Public Class Form1
         End If
     End Sub
 
-#End Region
-
-#Region "createHitbox"
-
     Private Sub createHitbox(ByVal newPoint As Point)
         ' Gets a new hitbox by clicking in one area and dragging the mouse to the current location.
         If hitTopLeft = New System.Drawing.Point Then
@@ -581,10 +499,6 @@ Partial Public Class Form1
         End If
     End Sub
 
-#End Region
-
-#Region "deleteBox"
-
     Private Sub deleteBox()
         Dim result As DialogResult = MessageBox.Show("Delete the selected box?", "Delete Box", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If result = Windows.Forms.DialogResult.Yes Then
@@ -601,10 +515,6 @@ Partial Public Class Form1
             updateBoxFields()
         End If
     End Sub
-
-#End Region
-
-#Region "pressBoxKey"
 
     Private Sub pressBoxKey(ByVal e As KeyEventArgs)
         ' Shortcuts run first and may change the box type or mode before the arrow handling below.
@@ -652,7 +562,5 @@ Partial Public Class Form1
             updateBoxFields()
         End If
     End Sub
-
-#End Region
 
 End Class

@@ -4,14 +4,6 @@ Imports System.IO
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    ' Editor declarations
-
-#Region "Sprite Preview Declarations"
-    ' Character variables
-
-    ' Sprite preview variables
-#End Region
-
 #Region "Sprite Preview"
     Private Sub updateSprite(canvas As Graphics, frame As Integer)
         canvas.Clear(Color.PowderBlue)
@@ -29,7 +21,7 @@ Partial Public Class Form1
     End Sub
 #End Region
 
-#Region "Save Character Files"
+#Region "Field Updates"
     Private Sub updateCurrentTab()
         If loadedFile = True Then
             ' These cases must match the tab order in tabControl. Nothing is updated before a file
@@ -59,7 +51,7 @@ Partial Public Class Form1
     End Sub
 #End Region
 
-#Region "Load Character Files"
+#Region "Load and Save Character Files"
     Private Function confirmLoadCharacter() As Boolean
         ' Button2 makes "No" the default, so pressing Enter keeps the current edits.
         Dim loadWarning = MessageBox.Show("This character file has unsaved edits." + Environment.NewLine + "Are you sure you wish to load another character?",
