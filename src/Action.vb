@@ -16,9 +16,6 @@ Public Class Action
     Public inputList As List(Of InputStep)
     Public frames As List(Of Frame)
 
-    ''' <summary>
-    ''' Both lists start empty rather than Nothing, so Clone can iterate them without checks.
-    ''' </summary>
     Public Sub New()
         inputList = New List(Of InputStep)
         frames = New List(Of Frame)
@@ -63,10 +60,6 @@ Public Class InputStep
         inputs = New List(Of String)
     End Sub
 
-    ''' <summary>
-    ''' Strings are immutable, so copying references still yields an independent list; an empty step
-    ''' clones to an empty step.
-    ''' </summary>
     Public Function Clone() As InputStep
         Dim newInputStep As New InputStep()
         For Each inp As String In inputs

@@ -1,6 +1,3 @@
-''' <summary>
-''' Members are numbered by position, so inserting one renumbers later ones.
-''' </summary>
 Enum CharConditions
     Any
     Stand

@@ -16,7 +16,6 @@ Public Class CreateNewCharacter
     Private Sub initializeDefaultActions() Handles MyBase.Load
 
         With newCharacter.defaultActions
-            ' Add throws on a duplicate key, so each slot name may appear only once.
             .Add("intro", 0)
             .Add("stand", 0)
             .Add("walk", 0)
@@ -181,7 +180,6 @@ Public Class CreateNewCharacter
         With xmlSettings
             .Indent = True
             .IndentChars = ("    ")
-            ' With the declaration omitted, WriteStartDocument emits no XML header.
             .OmitXmlDeclaration = True
         End With
 
@@ -193,12 +191,9 @@ Public Class CreateNewCharacter
         writeCharacterAttributes(xmlSaver)
 
         xmlSaver.WriteStartElement("verification")
-        ' Every file created here carries the same constant code.
         xmlSaver.WriteAttributeString("code", VERIFY_CHAR_CODE)
         xmlSaver.WriteEndElement()
 
-        ' WriteFullEndElement always writes an explicit closing tag, so empty elements such as
-        ' input_list come out as an open and close pair.
         xmlSaver.WriteFullEndElement()
         xmlSaver.Close()
 
@@ -270,9 +265,6 @@ Public Class CreateNewCharacter
         xmlSaver.WriteStartElement("default_actions")
 
         For Each actionKey As String In newCharacter.defaultActions.Keys
-            ' Each key becomes an element name, so keys must be valid XML names or
-            ' WriteStartElement throws. With the current list, this writes 22 elements, each
-            ' holding 0.
             xmlSaver.WriteStartElement(actionKey)
             xmlSaver.WriteValue(newCharacter.defaultActions(actionKey))
             xmlSaver.WriteFullEndElement()
@@ -307,7 +299,6 @@ Public Class CreateNewCharacter
         'The form automatically validates the input data, so it doesn't require verification here.
         act.name = addActionForm.txtName.Text
         act.filepath = addActionForm.txtFilepath.Text
-        ' Convert.ToInt32 rounds a Decimal half to even, so 2.5 becomes 2.
         act.width = Convert.ToInt32(addActionForm.numWidth.Value)
         act.height = Convert.ToInt32(addActionForm.numHeight.Value)
 

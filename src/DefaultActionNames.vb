@@ -1,6 +1,3 @@
-''' <summary>
-''' Brackets only escape names; declaration order sets each value, starting at 0.
-''' </summary>
 Enum DefaultActionNames
     [Intro]
     [Stand]

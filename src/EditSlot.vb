@@ -12,9 +12,6 @@ Public Class EditSlot
     ' Determines which box has been selected.
     Public boxID As Integer
 
-    ''' <summary>
-    ''' Clone calls charData.Clone unchecked, so charData must not be set to Nothing.
-    ''' </summary>
     Public Sub New()
         charData = New Character
     End Sub

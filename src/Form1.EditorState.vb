@@ -65,13 +65,10 @@ Partial Public Class Form1
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
-            ' When disposing is False the call comes from the finalizer, so managed objects such
-            ' as components are left alone; AndAlso also skips the Nothing check then.
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
         Finally
-            ' The Finally block runs the base Dispose even if disposing components throws.
             MyBase.Dispose(disposing)
         End Try
     End Sub

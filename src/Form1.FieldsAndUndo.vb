@@ -21,8 +21,6 @@ Partial Public Class Form1
 
     Private Sub writeFrameData(ByRef xmlSaver As Xml.XmlWriter, ByVal currentAction As Action)
         For Each actionFrame As Frame In currentAction.frames
-            ' XmlWriter accepts attributes only before any child content, so all frame attributes
-            ' must come before the box and projectile elements.
             xmlSaver.WriteStartElement("frame") 'open frame
             With xmlSaver
                 .WriteAttributeString("duration", actionFrame.duration)
@@ -46,8 +44,6 @@ Partial Public Class Form1
                 .WriteAttributeString("y_offset", currentHurtbox.y_offset)
                 .WriteAttributeString("width", currentHurtbox.width)
                 .WriteAttributeString("height", currentHurtbox.height)
-                ' WriteEndElement writes a self-closing tag here because the element has only
-                ' attributes, while WriteFullEndElement always writes a separate end tag.
                 .WriteEndElement() 'close hurtbox
             End With
         Next
@@ -96,8 +92,6 @@ Partial Public Class Form1
         ' and the Value as the number for the tag.
 
         For Each key As String In activeCharacter.defaultActions.Keys
-            ' The key becomes the element name, so every defaultActions key must be a valid XML
-            ' name. The value is an index into actionList.
             xmlSaver.WriteStartElement(key)
             xmlSaver.WriteValue(activeCharacter.defaultActions.Item(key))
             xmlSaver.WriteFullEndElement() ' close whatever tag we just made
@@ -342,8 +336,8 @@ Partial Public Class Form1
     Private Sub loadNewSprite()
         sprite.Dispose()
         sprite = Image.FromFile("characters/" + activeCharacter.actionList(activeAction).filepath)
-        ' Sprites sit on the canvas bottom. With a canvas height of 300 and a sprite height of
-        ' 120, the sprite top and every drawn offset start at y 180.
+        ' Sprites sit on the canvas bottom. With a sprite height of 120, the sprite top and every
+        ' drawn offset start at y 106.
         canvasOffset = CANVAS_HEIGHT - activeCharacter.actionList(activeAction).height 'for x offset and basically everything drawn
     End Sub
 

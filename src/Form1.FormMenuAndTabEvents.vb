@@ -185,8 +185,6 @@ Partial Public Class Form1
     'Changes the name of the current character
     'Errors if you attempt to change character name to nothing
     Private Sub changeCharacterName(sender As TextBox, e As EventArgs) Handles tabChar_txtName.Leave
-        ' In VB a string compared with Nothing is compared with "", so an empty name reverts to
-        ' the stored one.
         If sender.Text <> Nothing Then
             If sender.Text <> activeCharacter.name Then
 
@@ -473,8 +471,8 @@ Partial Public Class Form1
                 Next
                 activeCharacter.actionList(activeAction).width = tabAction_numWidth.Value
                 activeCharacter.actionList(activeAction).height = tabAction_numHeight.Value
-                ' The offset is recomputed after the new height is stored. For example, a canvas
-                ' height of 300 and an action height of 100 give 200.
+                ' The offset is recomputed after the new height is stored. For example, an action
+                ' height of 100 gives 126.
                 canvasOffset = CANVAS_HEIGHT - activeCharacter.actionList(activeAction).height
                 saveEditData()
                 updateActionFields()

@@ -244,8 +244,6 @@ Partial Public Class Form1
     'Add a copy of the projectile onto the canvas
     Private Sub addProjectile(sender As Object, e As EventArgs) Handles tabFrame_btnAddProjectile.Click
         Dim newFilepath = InputBox("Enter the filepath for the projectile's XML file:", "Add Projectile")
-        ' InputBox returns an empty string on Cancel, and VB string comparison treats Nothing and
-        ' "" as equal. Both a cancel and an empty entry therefore end up in this branch.
         If (newFilepath = Nothing) Then
             'Control flow for when the cancel button is clicked during input or the text box is empty (Do nothing)
         Else
@@ -831,7 +829,6 @@ Partial Public Class Form1
         If (e.Modifiers = Keys.Control And e.KeyCode = Keys.N) Then
             menuStrip.Focus()
             newCharacter()
-            ' Returning True tells the caller that the key was handled.
             Return True
         ElseIf (e.Modifiers = Keys.Control And e.KeyCode = Keys.O) Then
             menuStrip.Focus()

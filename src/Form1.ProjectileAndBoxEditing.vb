@@ -9,7 +9,6 @@ Partial Public Class Form1
         ' below that folder is stored in filepath.
         Dim XMLDoc As XDocument = XDocument.Load("characters/" & xmlPath)
         newProjectile.filepath = xmlPath
-        ' These are attributes on the projectile element under sidewalk_champion.
         newProjectile.spritesheet = XMLDoc.<sidewalk_champion>.<projectile>.@spritesheet
         newProjectile.width = XMLDoc.<sidewalk_champion>.<projectile>.@width
         newProjectile.height = XMLDoc.<sidewalk_champion>.<projectile>.@height
@@ -191,7 +190,6 @@ Partial Public Class Form1
                 tabBoxes_numHitstun.Text = activeBox.hitstun
                 tabBoxes_numBlockstun.Text = activeBox.blockstun
                 tabBoxes_cmbEffect.SelectedIndex = activeBox.effect
-                ' The stored block flags are converted to Boolean for the checkboxes.
                 tabBoxes_chkHighBlock.Checked = CBool(activeBox.highBlock)
                 tabBoxes_chkLowBlock.Checked = CBool(activeBox.lowBlock)
                 tabBoxes_numKnockback.Text = activeBox.knockback
@@ -218,8 +216,8 @@ Partial Public Class Form1
         Else
             activeBox = activeCharacter.actionList(activeAction).frames(activeFrame).hitboxes(activeBoxID)
         End If
-        ' Bounds keep the box inside the canvas, e.g. with a canvas 200 wide and a box 30 wide, X
-        ' can go no higher than 170. The bottom limit uses the action's height, not CANVAS_HEIGHT.
+        ' Bounds keep the box inside the canvas, e.g. with a box 30 wide, X can go no higher than
+        ' 354. The bottom limit uses the action's height, not CANVAS_HEIGHT.
         tabBoxes_numX.Maximum = CANVAS_WIDTH - activeBox.width
         ' Y can go negative, down to -canvasOffset, which is the top edge of the drawn canvas.
         tabBoxes_numY.Minimum = -1 * canvasOffset

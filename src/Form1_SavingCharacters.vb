@@ -475,8 +475,6 @@ Partial Public Class Form1
 
         For Each action In actions
             For Each frame In action.frames
-                ' With = Nothing, VB treats null and empty strings alike, so frames with no sound
-                ' are skipped.
                 If frame.sfxFilepath <> Nothing Then
                     If checkSfxFile(frame.sfxFilepath) = False Then allSFXAvailable = False
                 End If
@@ -509,8 +507,6 @@ Partial Public Class Form1
 
         fileDialog.ShowDialog()
 
-        ' In VB a string equals Nothing when it is empty, so this matches the empty-string test
-        ' used on load.
         If fileDialog.FileName <> Nothing Then
             saveAllCharacterData(fileDialog.FileName)
             ' The path is updated after writing, so later plain saves go to the new file.
@@ -519,7 +515,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub saveAllCharacterData(xmlPath As String)
-        ' The writer must be closed before the file is complete on disk.
         Dim xmlSaver As XmlWriter = XmlWriter.Create(xmlPath, xmlSettings)
 
         ' Start of document
@@ -580,8 +575,7 @@ Partial Public Class Form1
 
             ' Write information on this action
             With xmlSaver
-                ' The names must match those read in loadActionFromXML. Numbers are turned into
-                ' strings implicitly.
+                ' The names must match those read in loadActionFromXML.
                 .WriteAttributeString("name", action.name)
                 .WriteAttributeString("filepath", action.filepath)
                 .WriteAttributeString("width", action.width)

@@ -10,9 +10,6 @@ Public Class Frame
     Public hitboxes As List(Of Hitbox)
     Public projectiles As List(Of Projectile)
 
-    ''' <summary>
-    ''' All three lists start empty, so Clone's loops never meet Nothing.
-    ''' </summary>
     Public Sub New()
         hurtboxes = New List(Of Hurtbox)
         hitboxes = New List(Of Hitbox)

@@ -1,7 +1,3 @@
-''' <summary>
-''' Holds its own offsets and size instead of inheriting CollisionBox. Both strings stay Nothing
-''' until set.
-''' </summary>
 Public Class Projectile
     Public filepath As String
     Public spritesheet As String
@@ -12,9 +8,6 @@ Public Class Projectile
     Public width As Integer
     Public height As Integer
 
-    ''' <summary>
-    ''' Every field is a value type or string, so the copy shares nothing mutable.
-    ''' </summary>
     Public Function Clone() As Projectile
         Dim newProj As New Projectile()
         With newProj
